@@ -1,0 +1,61 @@
+Partial Public Class FormMain
+    Inherits System.Windows.Forms.Form
+
+    Private Sub ButtonSect2_Click(sender As Object, e As EventArgs) Handles ButtonSect2.Click
+        ' Assigned before DrowChart runs, so a redraw that reads it sees the new sector.
+        selectedSector = 1
+        ' Clearing must come before highlighting, or the chosen button loses its colour too.
+        sectorSelectButtonClearAll()
+        buttonSelectColor(ButtonSect2)
+        DrowChart()
+    End Sub
+
+
+    Private Sub ButtonSect3_Click(sender As Object, e As EventArgs) Handles ButtonSect3.Click
+        selectedSector = 2
+        sectorSelectButtonClearAll()
+        buttonSelectColor(ButtonSect3)
+        DrowChart()
+    End Sub
+
+
+    Private Sub ButtonSect4_Click(sender As Object, e As EventArgs) Handles ButtonSect4.Click
+        selectedSector = 3
+        sectorSelectButtonClearAll()
+        buttonSelectColor(ButtonSect4)
+      
+        DrowChart()
+    End Sub
+
+
+    Private Sub ButtonSect5_Click(sender As Object, e As EventArgs) Handles ButtonSect5.Click
+        selectedSector = 4
+        sectorSelectButtonClearAll()
+        buttonSelectColor(ButtonSect5)
+        
+        DrowChart()
+    End Sub
+    ''' <summary>
+    ''' A new sector button must be listed here, or it stays highlighted after another is chosen.
+    ''' </summary>
+    Private Sub sectorSelectButtonClearAll()
+
+        buttonCleaarColor(ButtonSectA)
+        buttonCleaarColor(ButtonSect1)
+        buttonCleaarColor(ButtonSect2)
+        buttonCleaarColor(ButtonSect3)
+        buttonCleaarColor(ButtonSect4)
+        buttonCleaarColor(ButtonSect5)
+
+    End Sub
+    Private Sub buttonCleaarColor(ByVal pButton As Button)
+        pButton.BackColor = SystemColors.Control
+        pButton.ForeColor = SystemColors.ControlText
+    End Sub
+
+    Private Sub buttonSelectColor(ByVal pButton As Button)
+
+        pButton.BackColor = SystemColors.ControlDarkDark
+        pButton.ForeColor = Color.White
+    End Sub
+End Class
