@@ -19,7 +19,7 @@ Partial Public Class FormMain
     ''' <summary>
     ''' The run being analysed. It fills the main grid, the combo box and the charts.
     ''' </summary>
-    Private mainData As New CLogData
+    Friend mainData As New CLogData
     ''' <summary>
     ''' The comparison run. It fills the reference grid. When both runs have a file, the charts draw
     ''' every range from x = 0.01 so the two runs line up.

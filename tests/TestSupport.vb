@@ -1,0 +1,118 @@
+Imports System.Reflection
+
+''' <summary>
+''' One logger record as the tests write it; the defaults are a calm, calibrated car.
+''' </summary>
+Friend Class Rec
+    Public AccX, AccY, AccZ As Short
+    Public ST As UShort = 2048 * 16
+    Public TH As UShort = 2048 * 16
+    Public BattV As UShort = 2790       ' about 7.5 V
+    Public RecV As UShort = 2232        ' about 6.0 V
+    Public Current As UShort = 1000     ' 18 A
+    Public RPM As UShort = 1500         ' 20000 rpm at 2 pulses a revolution
+    Public Temp1 As UShort = 5115       ' about 25 degC
+    Public Temp2 As UShort = 5115
+    Public Lap, Sector As UShort
+    Public Beacon As UShort() = {0, 0, 0, 0, 0, 0}
+End Class
+
+Friend Module TestSupport
+
+    ''' <summary>
+    ''' pCount records of one lap and sector, each changed by pSet where given.
+    ''' </summary>
+    Function Run(pLap As Integer, pSector As Integer, pCount As Integer, Optional pSet As Action(Of Rec) = Nothing) As IEnumerable(Of Rec)
+        Return Enumerable.Range(0, pCount).Select(
+            Function(i)
+                Dim r As New Rec With {.Lap = CUShort(pLap), .Sector = CUShort(pSector)}
+                If pSet IsNot Nothing Then pSet(r)
+                Return r
+            End Function).ToList()
+    End Function
+
+    ''' <summary>
+    ''' Writes a logger file in the layout CLogData.ImportFromRawData reads.
+    ''' </summary>
+    Function WriteDat(pVersion As Integer, pRecords As IEnumerable(Of Rec), Optional pName As String = "run.dat") As String
+        Dim dir = Path.Combine(Path.GetTempPath(), "smartlogger-tests", Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Dim fileName = Path.Combine(dir, pName)
+        Using bw As New BinaryWriter(File.Create(fileName))
+            For Each v As UShort In {2026, 5, 1, 10, 20, 30}
+                bw.Write(v)
+            Next
+            bw.Write(4321)                      ' LoggerID
+            bw.Write(CUShort(7))                ' LoggerFirmVer
+            bw.Write(CUShort(pVersion))
+            For Each v As Short In {0, 4096, 4096, 0, 4096, 4096, 0, 4096, 4096}
+                bw.Write(v)
+            Next
+            For Each v As Double In {0, 1, 0, 1, 0, 1, 0, 1}
+                bw.Write(v)
+            Next
+            ' direction, pulses, ST neutral/left/right, TH neutral/hi/break, range
+            For Each v As Integer In {1, 2, 2048, 1024, 3072, 2048, 3072, 1024, 2}
+                bw.Write(v)
+            Next
+            bw.Write(New Byte(512 - 138 - 1) {})
+            For Each r In pRecords
+                bw.Write(r.AccX) : bw.Write(r.AccY) : bw.Write(r.AccZ)
+                If pVersion = 2 OrElse pVersion = 3 Then
+                    bw.Write(New Byte(5) {})    ' angular velocities
+                    bw.Write(CUShort(30))       ' gyro temperature
+                    For Each v In {r.ST, r.TH, r.BattV, r.RecV, r.Current, r.RPM, r.Temp1, r.Temp2, 0US, r.Lap, r.Sector}
+                        bw.Write(v)
+                    Next
+                    If pVersion = 3 Then
+                        For Each v In r.Beacon
+                            bw.Write(v)
+                        Next
+                    End If
+                    bw.Write(0US)
+                Else
+                    For Each v In {r.ST, r.TH, r.BattV, r.RPM, r.Temp1, r.Lap, r.Sector}
+                        bw.Write(v)
+                    Next
+                End If
+            Next
+        End Using
+        Return fileName
+    End Function
+
+    ''' <summary>
+    ''' A version-2 file: an out lap, laps 1 to 3 of two sectors each (lap 2 the best), and a lap
+    ''' under way.
+    ''' </summary>
+    Function ThreeLapFile(Optional pName As String = "run.dat") As String
+        Return WriteDat(2, Run(0, 1, 100).Concat(Run(1, 1, 600)).Concat(Run(1, 2, 700)) _
+                    .Concat(Run(2, 1, 500)).Concat(Run(2, 2, 650)) _
+                    .Concat(Run(3, 1, 550)).Concat(Run(3, 2, 800)) _
+                    .Concat(Run(4, 1, 300)), pName)
+    End Function
+
+    ''' <summary>
+    ''' The program's main form as My.Application makes it: the default instance, shown, with its
+    ''' Load and Shown handlers run.
+    ''' </summary>
+    Function ShowMainForm() As FormMain
+        Global.SmartLogger.My.MyProject.Forms.FormMain = Nothing
+        Dim form = Global.SmartLogger.My.MyProject.Forms.FormMain
+        form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    ''' <summary>
+    ''' Runs a private member of the form, as its event handler would.
+    ''' </summary>
+    Function Invoke(pTarget As Object, pName As String, ParamArray pArgs() As Object) As Object
+        Dim m = pTarget.GetType().GetMethod(pName, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Return m.Invoke(pTarget, pArgs)
+    End Function
+
+    Function Settings() As Global.SmartLogger.My.MySettings
+        Return Global.SmartLogger.My.MySettings.Default
+    End Function
+
+End Module
