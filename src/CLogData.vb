@@ -327,6 +327,203 @@ Public Class CLogData
         bestTimeData.Clear()
     End Sub
 
+    ''' <summary>
+    ''' Reads a logger file: a 512-byte header, then records back to back whose size DataFormatVer
+    ''' selects (38 bytes for version 2, 50 for version 3, 20 for any other). The records then fall
+    ''' into laps and sectors by their Lap and Sector values.
+    ''' </summary>
+    Public Sub ImportFromRawData(ByVal pFileName As String)
+        ClearData()
+        FileName = pFileName
+        DataHeader.FileDate = File.GetLastWriteTime(pFileName)
+
+        Dim bytelist() As Byte = File.ReadAllBytes(pFileName)
+        Dim br As New BinaryReader(New MemoryStream(bytelist))
+        With DataHeader
+            .DataDate = New DateTime(br.ReadUInt16, br.ReadUInt16, br.ReadUInt16, br.ReadUInt16, br.ReadUInt16, br.ReadUInt16)
+            .LoggerID = br.ReadInt32
+            .LoggerFirmVer = br.ReadUInt16
+            .DataFormatVer = br.ReadUInt16
+            .AX0G = br.ReadInt16
+            .AX1GP = br.ReadInt16
+            .AX1GM = br.ReadInt16
+            .AY0G = br.ReadInt16
+            .AY1GP = br.ReadInt16
+            .AY1GM = br.ReadInt16
+            .AZ0G = br.ReadInt16
+            .AZ1GP = br.ReadInt16
+            .AZ1GM = br.ReadInt16
+            .BattOffset = br.ReadDouble
+            .BattSlope = br.ReadDouble
+            .Temp1Offset = br.ReadDouble
+            .Temp1Slope = br.ReadDouble
+            .Temp2Offset = br.ReadDouble
+            .Temp2Slope = br.ReadDouble
+            .CurrentOffset = br.ReadDouble
+            .CurrentSlope = br.ReadDouble
+            .LoggerMountedDirection = br.ReadInt32
+            .NumberOfPulsesPerRevolution = br.ReadInt32
+            .STNeutral = br.ReadInt32
+            .STLeft = br.ReadInt32
+            .STRight = br.ReadInt32
+            .THNeutral = br.ReadInt32
+            .THHi = br.ReadInt32
+            .THBreak = br.ReadInt32
+            .AccChartRange = br.ReadInt32
+        End With
+
+        Dim recSize As Integer
+        Select Case DataHeader.DataFormatVer
+            Case 2
+                recSize = 38
+            Case 3
+                recSize = 50
+            Case Else
+                recSize = 20
+        End Select
+        ' A trailing part shorter than one record is left out.
+        For pos As Integer = 512 To bytelist.Length - recSize Step recSize
+            br.BaseStream.Position = pos
+            Dim detail As New CLogDataDetail
+            With detail
+                .Header = DataHeader
+                .rawAccX = br.ReadInt16
+                .rawAccY = br.ReadInt16
+                .rawAccZ = br.ReadInt16
+                Select Case DataHeader.DataFormatVer
+                    Case 2, 3
+                        .DataFormat = 2
+                        .rawAngVX = br.ReadInt16
+                        .rawAngVY = br.ReadInt16
+                        .rawAngVZ = br.ReadInt16
+                        .rawGyroTemp = br.ReadUInt16
+                        .rawST = br.ReadUInt16
+                        .rawTH = br.ReadUInt16
+                        .rawBattV = br.ReadUInt16
+                        .rawRecV = br.ReadUInt16
+                        .rawCurrent = br.ReadUInt16
+                        .rawRPM = br.ReadUInt16
+                        .rawTemp1 = br.ReadUInt16
+                        .rawTemp2 = br.ReadUInt16
+                        br.ReadUInt16() ' unused
+                        .Lap = br.ReadUInt16
+                        .Sector = br.ReadUInt16
+                        If DataHeader.DataFormatVer = 3 Then
+                            .beaconRaw1 = br.ReadUInt16
+                            .beaconRaw2 = br.ReadUInt16
+                            .beaconRaw3 = br.ReadUInt16
+                            .beaconRaw4 = br.ReadUInt16
+                            .beaconRaw5 = br.ReadUInt16
+                            .beaconRaw6 = br.ReadUInt16
+                        End If
+                    Case Else
+                        .DataFormat = 1
+                        .rawST = br.ReadUInt16
+                        .rawTH = br.ReadUInt16
+                        .rawBattV = br.ReadUInt16
+                        .rawRPM = br.ReadUInt16
+                        .rawTemp1 = br.ReadUInt16
+                        .Lap = br.ReadUInt16
+                        .Sector = br.ReadUInt16
+                End Select
+            End With
+            _DataDetailList.Add(detail)
+        Next
+        br.Close()
+
+        ' The last run of equal Lap is the lap still under way when logging stopped, so it gets no
+        ' entry. Entry 0 is the run before the first lap line.
+        Dim lapRuns As List(Of Integer()) = Runs(0, _DataDetailList.Count - 1, Function(d) d.Lap)
+        For n As Integer = 0 To lapRuns.Count - 2
+            _LapSumDataList.Add(SummarizeLap(lapRuns(n)(0), lapRuns(n)(1)))
+        Next
+
+        ' Entry 0 is not a lap, so the best times are taken from entry 1 on.
+        With bestTimeData
+            For i As Integer = 1 To Laps
+                Dim sectors As List(Of SectorTimeData) = LapSumDataList(i).sectorTimeList
+                TakeBest(LapSumDataList(i).lapTime, i, .lapBest, .lapBestAt)
+                If sectors.Count > 0 Then TakeBest(sectors(0).sectorTime, i, .sector1Best, .sector1BestAt)
+                If sectors.Count > 1 Then TakeBest(sectors(1).sectorTime, i, .sector2Best, .sector2BestAt)
+                If sectors.Count > 2 Then TakeBest(sectors(2).sectorTime, i, .sector3Best, .sector3BestAt)
+                If sectors.Count > 3 Then TakeBest(sectors(3).sectorTime, i, .sector4Best, .sector4BestAt)
+                If sectors.Count > 4 Then TakeBest(sectors(4).sectorTime, i, .sector5Best, .sector5BestAt)
+            Next
+            If Laps > 0 Then .lapAve = Time / Laps
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' BestAt 0 marks a best not yet taken, so the first time given is always taken.
+    ''' </summary>
+    Private Shared Sub TakeBest(ByVal pTime As Double, ByVal pAt As Integer, ByRef pBest As Double, ByRef pBestAt As Integer)
+        If pBestAt = 0 OrElse pTime < pBest Then
+            pBest = pTime
+            pBestAt = pAt
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Splits records pStart to pEnd into runs of equal key, in file order: {first, last} each.
+    ''' </summary>
+    Private Function Runs(ByVal pStart As Integer, ByVal pEnd As Integer, ByVal pKey As Func(Of CLogDataDetail, Integer)) As List(Of Integer())
+        Dim ret As New List(Of Integer())
+        Dim runStart As Integer = pStart
+        For i As Integer = pStart + 1 To pEnd + 1
+            If i > pEnd OrElse pKey(_DataDetailList(i)) <> pKey(_DataDetailList(i - 1)) Then
+                ret.Add({runStart, i - 1})
+                runStart = i
+            End If
+        Next
+        Return ret
+    End Function
+
+    ''' <summary>
+    ''' One lap's sectors and values over records pStart to pEnd. RPM markers (negative values) and
+    ''' NaN values are left out, and a value with nothing left is 0.
+    ''' </summary>
+    Private Function SummarizeLap(ByVal pStart As Integer, ByVal pEnd As Integer) As CLapSummaryData
+        Dim lap As New CLapSummaryData
+        Dim recs As List(Of Integer) = Enumerable.Range(pStart, pEnd - pStart + 1).ToList
+        With lap
+            .lapNo = _DataDetailList(pStart).Lap
+            .StartRecNo = pStart
+            .EndRecNo = pEnd
+            For Each run As Integer() In Runs(pStart, pEnd, Function(d) d.Sector)
+                .sectorTimeList.Add(New SectorTimeData With {.sectorNo = _DataDetailList(run(0)).Sector, .StartRecNo = run(0), .EndRecNo = run(1)})
+            Next
+
+            .battVStart = _DataDetailList(pStart).BattV
+            .battVEnd = _DataDetailList(pEnd).BattV
+            .battVAve = Average(recs.Select(Function(i) _DataDetailList(i).BattV))
+            Dim rpms As List(Of Integer) = recs.Select(Function(i) RPM(i, 0)).Where(Function(r) r >= 0).ToList
+            If rpms.Count > 0 Then
+                .rpmMax = rpms.Max
+                .rpmMin = rpms.Min
+                .rpmAve = rpms.Average
+            End If
+            rpms = recs.Select(Function(i) RPM(i, 5)).Where(Function(r) r >= 0).ToList
+            If rpms.Count > 0 Then
+                .rpmFMax = rpms.Max
+                .rpmFMin = rpms.Min
+                .rpmFAve = rpms.Average
+            End If
+            .curAve = Average(recs.Select(Function(i) _DataDetailList(i).Current))
+            .mAH = .curAve * recs.Count / 100 / 3600 * 1000
+            .thP = recs.Where(Function(i) _DataDetailList(i).TH > 98).Count / recs.Count * 100
+            .temp1Ave = Average(recs.Select(Function(i) _DataDetailList(i).Temp1))
+            .temp2Ave = Average(recs.Select(Function(i) _DataDetailList(i).Temp2))
+            .gMax = recs.Max(Function(i) VectAcc(i, 5))
+        End With
+        Return lap
+    End Function
+
+    Private Shared Function Average(ByVal pValues As IEnumerable(Of Double)) As Double
+        Dim values As List(Of Double) = pValues.Where(Function(v) Not Double.IsNaN(v)).ToList
+        If values.Count = 0 Then Return 0
+        Return values.Average
+    End Function
+
     Public Sub SetDataV1(ByVal pByteStream() As Byte)
 
     End Sub
