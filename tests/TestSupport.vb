@@ -1,5 +1,8 @@
 Imports System.Reflection
 
+' Forms, My.Settings and v2t's table are shared, so the tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' One logger record as the tests write it; the defaults are a calm, calibrated car.
 ''' </summary>
