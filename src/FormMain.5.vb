@@ -489,7 +489,7 @@ Partial Public Class FormMain
         Dim voltEnd As Double = -1
         Dim voltSum As Double = 0
 
-        Dim recCount As Integer = 1
+        Dim recCount As Integer = 0
 
         Dim rpm As Integer
 

@@ -110,12 +110,12 @@ Partial Public Class FormMain
             .RecVolt = CheckBoxRecV.Checked
             .GFilter = CheckBoxGFilter.Checked
             .RPMFilter = CheckBoxRpmFilter.Checked
-            ' An empty box falls back to a default: 20000 for RPM max, 0 for RPM min, 15 for lap
+            ' An empty box falls back to a default: 20 for RPM max, 0 for RPM min, 15 for lap
             ' time. Non-numeric text makes CInt throw, since only the empty case has a fallback.
             If TextBoxRpmRange.Text <> "" Then
                 My.Settings.RPMMax = CInt(TextBoxRpmRange.Text)
             Else
-                .RPMMax = 20000
+                .RPMMax = 20
             End If
             If TextBoxRpmRangeMin.Text <> "" Then
                 My.Settings.RPMMin = CInt(TextBoxRpmRangeMin.Text)
