@@ -84,12 +84,12 @@ Friend Module TestSupport
     End Function
 
     ''' <summary>
-    ''' A version-2 file: an out lap, laps 1 to 3 of two sectors each (lap 2 the best), and a lap
-    ''' under way.
+    ''' A version-2 file of 4100 records: an out lap of 1.00 s; lap 1 of 6.00 + 6.00 s, lap 2 of
+    ''' 5.00 s at full throttle + 6.50 s, lap 3 of 5.50 + 8.00 s; and 3.00 s of a lap under way.
     ''' </summary>
     Function ThreeLapFile(Optional pName As String = "run.dat") As String
-        Return WriteDat(2, Run(0, 1, 100).Concat(Run(1, 1, 600)).Concat(Run(1, 2, 700)) _
-                    .Concat(Run(2, 1, 500)).Concat(Run(2, 2, 650)) _
+        Return WriteDat(2, Run(0, 1, 100).Concat(Run(1, 1, 600)).Concat(Run(1, 2, 600)) _
+                    .Concat(Run(2, 1, 500, Sub(r) r.TH = 3072 * 16)).Concat(Run(2, 2, 650)) _
                     .Concat(Run(3, 1, 550)).Concat(Run(3, 2, 800)) _
                     .Concat(Run(4, 1, 300)), pName)
     End Function
@@ -112,6 +112,55 @@ Friend Module TestSupport
     Function Invoke(pTarget As Object, pName As String, ParamArray pArgs() As Object) As Object
         Dim m = pTarget.GetType().GetMethod(pName, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
         Return m.Invoke(pTarget, pArgs)
+    End Function
+
+    ''' <summary>
+    ''' Runs pAction, which opens the program's modal dialogs, and answers each dialog that opens,
+    ''' in turn, with the next of pAnswers, as a user would.
+    ''' </summary>
+    Sub AnswerDialogs(pAction As Action, ParamArray pAnswers() As Action(Of Form))
+        Dim answers As New Queue(Of Action(Of Form))(pAnswers)
+        Dim answering As New HashSet(Of Form)
+        Using timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick,
+                Sub()
+                    Dim dialog = Application.OpenForms.Cast(Of Form).LastOrDefault(
+                        Function(f) f.Modal AndAlso f.Visible AndAlso Not answering.Contains(f))
+                    If dialog Is Nothing OrElse answers.Count = 0 Then Return
+                    ' Answered until it closes; the same dialog may be shown again.
+                    answering.Add(dialog)
+                    AddHandler dialog.VisibleChanged, Sub(sender, e) If Not dialog.Visible Then answering.Remove(dialog)
+                    answers.Dequeue()(dialog)
+                End Sub
+            timer.Start()
+            pAction()
+        End Using
+        Assert.Empty(answers)
+    End Sub
+
+    ''' <summary>
+    ''' Answers a file dialog: types the full path into its file name box and presses Open.
+    ''' </summary>
+    Function PickFile(pFileName As String) As Action(Of Form)
+        Return Sub(dialog)
+                   Dim all = Descendants(dialog).ToList()
+                   all.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = pFileName
+                   all.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>
+    ''' Answers a message box by closing it.
+    ''' </summary>
+    ReadOnly CloseIt As Action(Of Form) = Sub(dialog) dialog.Close()
+
+    Iterator Function Descendants(pControl As Control) As IEnumerable(Of Control)
+        For Each child As Control In pControl.Controls
+            Yield child
+            For Each grandChild In Descendants(child)
+                Yield grandChild
+            Next
+        Next
     End Function
 
     Function Settings() As Global.SmartLogger.My.MySettings
