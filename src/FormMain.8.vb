@@ -231,7 +231,7 @@ Partial Public Class FormMain
 
     End Sub
 
-    Private Function GetStartPoint(ByVal pFileName As String, ByVal pFileSize As UInt64) As UInt64
+    Private Function GetStartPoint(ByVal pFileName As String, ByVal pFileSize As UInt64) As Double
 
         Dim rowArray() As DataRow
 
@@ -242,7 +242,7 @@ Partial Public Class FormMain
             ' 'O''Brien.mp4'. A size mismatch means no match, and the result is 0.
             rowArray = dtSetFileInfo.Tables("FILE_INFO").Select("FILE_NAME='" + Replace(pFileName, "'", "''") + "' and FILE_SIZE=" + pFileSize.ToString)
             If rowArray.Count > 0 Then
-                GetStartPoint = CULng(rowArray(0)("START_POINT"))
+                GetStartPoint = CDbl(rowArray(0)("START_POINT"))
             End If
 
         End If
