@@ -184,4 +184,205 @@ Public Class JobTests
         Assert.Equal(20000.0, form.Chart1.ChartAreas("ChartAreaRPM").AxisY.Maximum)
     End Sub
 
+    <Fact>
+    Public Sub DraggingOnAChartShowsTheValuesUnderTheLineAndTheTimeSpan()
+        Dim recs = Run(0, 0, 100).Concat(Run(1, 0, 1000)).Concat(Run(2, 0, 10)).ToList()
+        For i = 0 To recs.Count - 1
+            recs(i).RPM = CUShort(1000 + i)
+            recs(i).Temp1 = CUShort(4000 + i)
+        Next
+        OpenMain(WriteDat(2, recs))
+        form.ComboBoxMainLap.SelectedIndex = 1
+        Dim chart = form.Chart1
+        Dim left = CInt(Math.Round(chart.Width * 0.04))
+        Dim right = CInt(chart.Width - Math.Round(chart.Width * 0.01) - 2)
+        Dim idAt = Function(x As Integer) Math.Max(0, Math.Min(999, CInt(Math.Round((x - left) / (right - left) * 1000))))
+        Dim offset = chart.Location.X + form.TabControl1.Location.X + 4
+        Dim x1 = left + (right - left) \ 4
+        Dim x2 = left + (right - left) \ 2
+
+        Invoke(form, "Chart1_MouseDown", chart, New MouseEventArgs(MouseButtons.Left, 1, x1, 100, 0))
+        Invoke(form, "Chart1_MouseMove", chart, New MouseEventArgs(MouseButtons.Left, 0, x2, 100, 0))
+
+        Assert.True(form.LabelLine.Visible)
+        Assert.Equal(x2 + offset, form.LabelLine.Left)
+        Dim id = idAt(x2)
+        Assert.Equal(chart.Series("RPM").Points(id).YValues(0).ToString("0"), form.TextBoxLineRPMM.Text)
+        Assert.Equal(form.Chart2.Series("Temp1").Points(id).YValues(0).ToString("0"), form.TextBoxLineTemp1M.Text)
+        Assert.Equal(CStr(id / 100), form.TextBoxLineTime1.Text)
+        Assert.Equal((Math.Abs(idAt(x2 + offset) - idAt(x1 + offset)) / 100).ToString("0.00"), form.TextBoxLineTimeSpan1.Text)
+        Assert.NotEqual("0.00", form.TextBoxLineTimeSpan1.Text)
+
+        Invoke(form, "Chart1_MouseUp", chart, New MouseEventArgs(MouseButtons.Left, 1, x2, 100, 0))
+        Assert.False(form.LabelLine.Visible)
+        Assert.False(form.TextBoxLineRPMM.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ClearingTheMainRunEmptiesItsBoxesListAndTable()
+        OpenMain(ThreeLapFile())
+        form.ComboBoxMainLap.SelectedIndex = 1
+
+        Invoke(form, "PictureBoxClearMain_MouseClick", form.PictureBoxClearMain, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+
+        Assert.Equal("", form.TextBoxFileNameMain.Text)
+        Assert.Equal("", form.TextBoxLapsAndTimeMain.Text)
+        Assert.Equal("", form.TextBoxLoggerSerialMain.Text)
+        Assert.Equal("", form.TextBoxMainBestLap.Text)
+        Assert.Equal("", form.TextBoxRpmAve.Text)
+        Assert.Empty(form.ComboBoxMainLap.Items)
+        Assert.Equal(0, form.DataGridViewMain.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        Assert.Empty(form.Chart1.Series)
+        Assert.Equal("", form.mainData.FileName)
+    End Sub
+
+    <Fact>
+    Public Sub CsvExportWritesThreeFilesBesideTheLogForAllDataOrOneLap()
+        Dim fileName = ThreeLapFile()
+        Dim dir = Path.GetDirectoryName(fileName)
+        OpenMain(fileName)
+
+        AnswerDialogs(AddressOf form.ButtonSave.PerformClick, CloseIt)
+
+        Dim values = File.ReadAllLines(Path.Combine(dir, "run.csv"))
+        Assert.Equal(4101, values.Length)
+        Assert.StartsWith("#,AccX,AccY,AccZ,", values(0))
+        Assert.StartsWith("1300,0.00,0.00,0.00,0.00,0.00,0.00,30,0.0,100.0,7.500,6.000,18.000,20000,", values(1301))
+        Dim raw = File.ReadAllLines(Path.Combine(dir, "run-raw.csv"))
+        Assert.Equal(4101, raw.Length)
+        Assert.EndsWith(",2,1," & String.Join(" ", Enumerable.Repeat(New String("0"c, 16), 6)) & ",", raw(1301))
+        Assert.Equal({"0" & vbTab & "1.00", "1" & vbTab & "12.00", "2" & vbTab & "11.50", "3" & vbTab & "13.50"},
+                     File.ReadAllLines(Path.Combine(dir, "run-laps.csv")))
+
+        form.ComboBoxMainLap.SelectedIndex = 2
+        AnswerDialogs(AddressOf form.ButtonSave.PerformClick,
+                      Sub(dialog) DirectCast(dialog, DialogCSVType).OK_Button.PerformClick(), CloseIt)
+
+        Dim lap = File.ReadAllLines(Path.Combine(dir, "run-2.csv"))
+        Assert.Equal(1151, lap.Length)
+        Assert.StartsWith("1300,", lap(1))
+        Assert.StartsWith("2449,", lap(1150))
+        Assert.Equal(1151, File.ReadAllLines(Path.Combine(dir, "run-2-raw.csv")).Length)
+        Assert.Equal(4, File.ReadAllLines(Path.Combine(dir, "run-2-laps.csv")).Length)
+    End Sub
+
+    <Fact>
+    Public Sub LapTimeEditOffsetsTheRecordsAndOkWritesTheLapsIntoTheFile()
+        Dim fileName = ThreeLapFile()
+        Dim original = File.ReadAllBytes(fileName)
+        OpenMain(fileName)
+        form.TabControl1.SelectedTab = form.TabPageInfo
+
+        AnswerDialogs(AddressOf form.ButtonLapTimeEsit.PerformClick,
+            Sub(dialog)
+                Dim edit = DirectCast(dialog, FormLapTimeEdit)
+                Assert.Equal("1.00" & vbCrLf & "12.00" & vbCrLf & "11.50" & vbCrLf & "13.50" & vbCrLf, edit.TextBoxLapTimeList.Text)
+                Assert.Equal(1150, edit.Chart1.Series("RPM2").Points.Count)
+                edit.TextBoxLapTimeList.Text = "2.00" & vbCrLf & "10.00" & vbCrLf & "10.00" & vbCrLf & "10.00"
+
+                edit.Button1.PerformClick()
+
+                Assert.Equal(0US, form.mainData.DataDetailList(198).Lap)
+                Assert.Equal(1US, form.mainData.DataDetailList(199).Lap)
+                Assert.Equal(1000, edit.Chart1.Series("RPM1").Points.Count)
+                Assert.Equal(1000, edit.Chart1.Series("RPM3").Points.Count)
+                Assert.Equal(901, edit.Chart1.Series("RPM4").Points.Count)
+                edit.ButtonOk.PerformClick()
+            End Sub)
+
+        Assert.Equal(original, File.ReadAllBytes(fileName & ".bak"))
+        Assert.Equal({1.99, 10.0, 10.0, 10.0}, form.mainData.LapSumDataList.Select(Function(l) l.lapTime))
+        Assert.Equal("3L 0min 30.00", form.TextBoxLapsAndTimeMain.Text)
+        Dim reread As New CLogData
+        reread.ImportFromRawData(fileName)
+        Assert.Equal(3, reread.Laps)
+        Assert.All(reread.DataDetailList, Sub(d) Assert.Equal(0US, d.Sector))
+    End Sub
+
+    <Fact>
+    Public Sub SummaryDrawsOnePointPerLapForEachOfFiveFilesAndClearEmptiesThem()
+        Dim files = Enumerable.Range(1, 5).Select(
+            Function(k) WriteDat(2, Enumerable.Range(0, k + 2).SelectMany(Function(lap) Run(lap, 0, 100 + 10 * lap)), "s" & k & ".dat")).ToList()
+        form.TabControl1.SelectedTab = form.TabPageSummary
+
+        AnswerDialogs(AddressOf form.ButtonSummartDataLoad.PerformClick,
+            New Action(Of Form)() {Sub(dialog)
+                 Dim summary = DirectCast(dialog, DialogSummary)
+                 For Each button In {summary.ButtonOpen1, summary.ButtonOpen2, summary.ButtonOpen3, summary.ButtonOpen4, summary.ButtonOpen5}
+                     button.PerformClick()
+                 Next
+                 summary.OK_Button.PerformClick()
+             End Sub}.Concat(files.Select(AddressOf PickFile)).ToArray())
+
+        Dim dialogSummary = Global.SmartLogger.My.MyProject.Forms.DialogSummary
+        Assert.EndsWith("s3.dat", dialogSummary.TextBoxFileName3.Text)
+        For k = 1 To 5
+            Assert.Equal(k, form.ChartSum1.Series("Time" & k).Points.Count)
+            Assert.Equal(k, form.ChartSum8.Series("mAh" & k).Points.Count)
+        Next
+        Assert.Equal({1.1, 1.2, 1.3}, form.ChartSum1.Series("Time3").Points.Select(Function(p) p.YValues(0)))
+        Assert.Equal({1.0, 2.0, 3.0}, form.ChartSum1.Series("Time3").Points.Select(Function(p) p.XValue))
+        Assert.Equal(20000.0, form.ChartSum3.Series("Max2").Points(0).YValues(0))
+        Assert.Equal(4, form.ChartSum5.Series("Temp4-2").Points.Count)
+        Assert.Equal(18.0, form.ChartSum7.Series("Cur5").Points(4).YValues(0), 6)
+        Assert.Equal(3, form.ChartSum2.Series("GMax3").Points.Count)
+        Assert.Equal(3, form.ChartSum4.Series("THP3").Points.Count)
+        Assert.Equal(3, form.ChartSum6.Series("BattV3").Points.Count)
+
+        AnswerDialogs(AddressOf form.ButtonSummartDataLoad.PerformClick,
+            Sub(dialog)
+                Dim summary = DirectCast(dialog, DialogSummary)
+                summary.ButtonClear.PerformClick()
+                summary.OK_Button.PerformClick()
+            End Sub)
+
+        Assert.Equal("", dialogSummary.TextBoxFileName3.Text)
+        Assert.All(form.ChartSum1.Series, Sub(s) Assert.Empty(s.Points))
+    End Sub
+
+    <Fact>
+    Public Sub MovieStartIsStoredBesideTheProgramAndPlayPlaysTheChosenLap()
+        Dim configFile = Path.Combine(Path.GetDirectoryName(GetType(FormMain).Assembly.Location), "Config.xml")
+        File.Delete(configFile)
+        Dim log = ThreeLapFile()
+        Dim movie = Path.Combine(Path.GetDirectoryName(log), "onboard.mp4")
+        File.WriteAllBytes(movie, New Byte(999) {})
+        Dim player = form.AxWindowsMediaPlayer1
+        form.TabControl1.SelectedTab = form.TabPageMov
+
+        AnswerDialogs(AddressOf form.ButtonMovFileOpen.PerformClick, PickFile(movie))
+        Assert.Equal("onboard.mp4", form.TextBoxMovFileName.Text)
+        Assert.Equal("0.00", form.TextBoxMovStartPos.Text)
+        Assert.Equal(movie, player.URL)
+
+        player.Ctlcontrols.currentPosition = 12.5
+        form.ButtonMovStartPos.PerformClick()
+        Assert.Equal("12.50", form.TextBoxMovStartPos.Text)
+        Assert.Contains("onboard.mp4", File.ReadAllText(configFile))
+
+        Dim nextStart = ShowMainForm()
+        AnswerDialogs(AddressOf nextStart.ButtonOpenMain.PerformClick, PickFile(log))
+        nextStart.TabControl1.SelectedTab = nextStart.TabPageMov
+        AnswerDialogs(AddressOf nextStart.ButtonMovFileOpen.PerformClick, PickFile(movie))
+        Assert.Equal("12.50", nextStart.TextBoxMovStartPos.Text)
+        player = nextStart.AxWindowsMediaPlayer1
+        Assert.Equal(12.5, player.Ctlcontrols.currentPosition, 1)
+
+        nextStart.ButtonMovPlay.PerformClick()
+        Assert.False(nextStart.TimerMovStop.Enabled)
+
+        nextStart.ComboBoxMainLap.SelectedIndex = 2
+        nextStart.ButtonMovPlay.PerformClick()
+        Assert.InRange(player.Ctlcontrols.currentPosition, 23.5, 24.5)
+        Assert.True(nextStart.TimerMovStop.Enabled)
+        Assert.Equal(13500, nextStart.TimerMovStop.Interval)
+
+        Invoke(nextStart, "TimerMovStop_Tick", nextStart.TimerMovStop, EventArgs.Empty)
+        Assert.False(nextStart.TimerMovStop.Enabled)
+        Dim paused = player.Ctlcontrols.currentPosition
+        Threading.Thread.Sleep(50)
+        Assert.Equal(paused, player.Ctlcontrols.currentPosition)
+        File.Delete(configFile)
+    End Sub
+
 End Class

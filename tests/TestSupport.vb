@@ -130,7 +130,9 @@ Friend Module TestSupport
                     ' Answered until it closes; the same dialog may be shown again.
                     answering.Add(dialog)
                     AddHandler dialog.VisibleChanged, Sub(sender, e) If Not dialog.Visible Then answering.Remove(dialog)
-                    answers.Dequeue()(dialog)
+                    ' Answered from the dialog's own message loop, so that a dialog it opens is answered too.
+                    Dim answer = answers.Dequeue()
+                    dialog.BeginInvoke(Sub() answer(dialog))
                 End Sub
             timer.Start()
             pAction()
@@ -152,7 +154,7 @@ Friend Module TestSupport
     ''' <summary>
     ''' Answers a message box by closing it.
     ''' </summary>
-    ReadOnly CloseIt As Action(Of Form) = Sub(dialog) dialog.Close()
+    Friend ReadOnly CloseIt As Action(Of Form) = Sub(dialog) dialog.Close()
 
     Iterator Function Descendants(pControl As Control) As IEnumerable(Of Control)
         For Each child As Control In pControl.Controls
