@@ -669,6 +669,10 @@ Partial Public Class FormMain
         InitializeComponent()
 
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
+        ' The lap tables lie on tabs that are not shown at first. Their handles are made here, so a
+        ' table filled before its tab is shown keeps its column formats and yellow cells.
+        Dim handle As IntPtr = DataGridViewMain.Handle
+        handle = DataGridViewRef.Handle
 
     End Sub
 

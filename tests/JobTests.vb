@@ -53,6 +53,8 @@ Public Class JobTests
         Assert.Equal("", form.TextBoxMainBestSector3.Text)
         Assert.Equal({"00L 1.00", "01L 12.00", "02L 11.50 *", "03L 13.50", "04L "}, Items(form.ComboBoxMainLap))
 
+        form.TabControl1.SelectedTab = form.TabPageInfo
+        Application.DoEvents()
         Dim grid = form.DataGridViewMain
         Assert.Equal(4, grid.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
         Assert.Equal(13.5D, grid.Item("Time", 3).Value)
@@ -77,7 +79,11 @@ Public Class JobTests
         Assert.Equal("11.00", form.TextBoxRefSimBestLap.Text)
         Assert.Equal("02L 11.50 *", form.ComboBoxRefLap.Items(2))
         Assert.Equal(5, form.ComboBoxRefLap.Items.Count)
+        form.TabControl1.SelectedTab = form.TabPageInfo
+        form.TabControlDataGrid.SelectedTab = form.TabPageDataGridRef
+        Application.DoEvents()
         Assert.True(IsYellow(form.DataGridViewRef, "Time", 2))
+        Assert.Equal("##0.00", form.DataGridViewRef.Columns("Time").DefaultCellStyle.Format)
 
         Dim ref = form.Chart1.Series("RPMRef")
         Assert.Equal(Color.Gray, ref.Color)
