@@ -15,7 +15,7 @@ Public Class FormLapTimeEdit
         TextBoxLapTimeList.Text.Trim(ControlChars.CrLf)
 
         '改行でSplit
-        txt = TextBoxLapTimeList.Text.Split(ControlChars.CrLf)
+        txt = TextBoxLapTimeList.Text.Split({ControlChars.CrLf, ControlChars.Lf}, StringSplitOptions.None)
 
         'スタート
         Dim initStartIndex As Integer = 0

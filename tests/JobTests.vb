@@ -284,7 +284,8 @@ Public Class JobTests
                 Dim edit = DirectCast(dialog, FormLapTimeEdit)
                 Assert.Equal("1.00" & vbCrLf & "12.00" & vbCrLf & "11.50" & vbCrLf & "13.50" & vbCrLf, edit.TextBoxLapTimeList.Text)
                 Assert.Equal(1150, edit.Chart1.Series("RPM2").Points.Count)
-                edit.TextBoxLapTimeList.Text = "2.00" & vbCrLf & "10.00" & vbCrLf & "10.00" & vbCrLf & "10.00"
+                ' Enter in a text box gives a bare line feed under Mono.
+                edit.TextBoxLapTimeList.Text = "2.00" & vbLf & "10.00" & vbLf & "10.00" & vbCrLf & "10.00"
 
                 edit.Button1.PerformClick()
 
