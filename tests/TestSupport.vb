@@ -121,6 +121,7 @@ Friend Module TestSupport
     Sub AnswerDialogs(pAction As Action, ParamArray pAnswers() As Action(Of Form))
         Dim answers As New Queue(Of Action(Of Form))(pAnswers)
         Dim answering As New HashSet(Of Form)
+        Dim failure As Exception = Nothing
         Using timer As New Timer With {.Interval = 50}
             AddHandler timer.Tick,
                 Sub()
@@ -132,11 +133,20 @@ Friend Module TestSupport
                     AddHandler dialog.VisibleChanged, Sub(sender, e) If Not dialog.Visible Then answering.Remove(dialog)
                     ' Answered from the dialog's own message loop, so that a dialog it opens is answered too.
                     Dim answer = answers.Dequeue()
-                    dialog.BeginInvoke(Sub() answer(dialog))
+                    dialog.BeginInvoke(
+                        Sub()
+                            Try
+                                answer(dialog)
+                            Catch ex As Exception
+                                failure = ex
+                                dialog.Close()
+                            End Try
+                        End Sub)
                 End Sub
             timer.Start()
             pAction()
         End Using
+        If failure IsNot Nothing Then Throw failure
         Assert.Empty(answers)
     End Sub
 
