@@ -27,6 +27,9 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Inherits Control
         Implements ISupportInitialize
 
+        ' A series with no colour of its own takes one of these by its place, so overlaid laps differ.
+        Private Shared ReadOnly SeriesColors As Color() = {Color.SteelBlue, Color.DarkOrange, Color.SeaGreen, Color.Crimson, Color.MediumPurple, Color.Sienna}
+
         Public ReadOnly Property Series As SeriesCollection
         Public ReadOnly Property ChartAreas As ChartAreaCollection
         Public ReadOnly Property Legends As New Collection(Of Legend)
@@ -63,7 +66,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                 If yMax = yMin Then yMax = yMin + 1
                 e.Graphics.SetClip(plot)
                 For Each s In inArea
-                    Using pen As New Pen(If(s.Color.IsEmpty, Color.Black, s.Color), Math.Max(1, s.BorderWidth))
+                    Using pen As New Pen(If(s.Color.IsEmpty, SeriesColors(Series.IndexOf(s) Mod SeriesColors.Length), s.Color), Math.Max(1, s.BorderWidth))
                         Dim line As New List(Of PointF)
                         For Each p In s.Points
                             Dim y = p.YValues(0)
