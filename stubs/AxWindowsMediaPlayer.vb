@@ -1,6 +1,7 @@
 ' Stand-in for the Windows Media Player ActiveX control (AxWMPLib), which can't be had here. It
 ' decodes no video: it keeps the URL, the position and the play state, advances the position with
-' the clock while playing, and paints the file name, position and state as text.
+' the clock while playing, and paints the file name, position and state as text; a click on it plays
+' or pauses.
 Imports System.ComponentModel
 
 Namespace AxWMPLib
@@ -36,6 +37,13 @@ Namespace AxWMPLib
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+
+        ' A click plays or pauses, as the player's own button does, so a start can be picked for Set.
+        Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
+            MyBase.OnMouseClick(e)
+            If _URL = "" Then Return
+            If Ctlcontrols.playing Then Ctlcontrols.pause() Else Ctlcontrols.play()
         End Sub
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
