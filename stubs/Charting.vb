@@ -31,13 +31,13 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Private Shared ReadOnly SeriesColors As Color() = {Color.SteelBlue, Color.DarkOrange, Color.SeaGreen, Color.Crimson, Color.MediumPurple, Color.Sienna}
 
         Public ReadOnly Property Series As SeriesCollection
-        Public ReadOnly Property ChartAreas As ChartAreaCollection
+        Public ReadOnly Property ChartAreas As ChartNamedElementCollection(Of ChartArea)
         Public ReadOnly Property Legends As New Collection(Of Legend)
         Public Property Palette As ChartColorPalette
 
         Public Sub New()
             Series = New SeriesCollection(Me)
-            ChartAreas = New ChartAreaCollection(Me)
+            ChartAreas = New ChartNamedElementCollection(Of ChartArea)(Me)
             DoubleBuffered = True
             BackColor = Color.White
         End Sub
@@ -102,27 +102,34 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         End Function
     End Class
 
-    Public Class ChartAreaCollection
-        Inherits Collection(Of ChartArea)
-        Private ReadOnly owner As Chart
+    Public Class ChartNamedElement
+        Public Property Name As String = ""
+    End Class
+
+    ''' <summary>
+    ''' Elements found by index or by name; adding or clearing repaints the chart.
+    ''' </summary>
+    Public Class ChartNamedElementCollection(Of T As {ChartNamedElement, New})
+        Inherits Collection(Of T)
+        Protected ReadOnly owner As Chart
 
         Friend Sub New(pOwner As Chart)
             owner = pOwner
         End Sub
 
-        Default Public Overloads ReadOnly Property Item(name As String) As ChartArea
+        Default Public Overloads ReadOnly Property Item(name As String) As T
             Get
-                Return Items.First(Function(a) a.Name = name)
+                Return Items.First(Function(element) element.Name = name)
             End Get
         End Property
 
-        Public Overloads Function Add(name As String) As ChartArea
-            Dim area As New ChartArea With {.Name = name}
-            Add(area)
-            Return area
+        Public Overloads Function Add(name As String) As T
+            Dim element As New T With {.Name = name}
+            Add(element)
+            Return element
         End Function
 
-        Protected Overrides Sub InsertItem(index As Integer, item As ChartArea)
+        Protected Overrides Sub InsertItem(index As Integer, item As T)
             MyBase.InsertItem(index, item)
             owner.Invalidate()
         End Sub
@@ -134,39 +141,20 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Class
 
     Public Class SeriesCollection
-        Inherits Collection(Of Series)
-        Private ReadOnly owner As Chart
+        Inherits ChartNamedElementCollection(Of Series)
 
         Friend Sub New(pOwner As Chart)
-            owner = pOwner
+            MyBase.New(pOwner)
         End Sub
-
-        Default Public Overloads ReadOnly Property Item(name As String) As Series
-            Get
-                Return Items.First(Function(s) s.Name = name)
-            End Get
-        End Property
-
-        Public Overloads Function Add(name As String) As Series
-            Dim s As New Series With {.Name = name}
-            Add(s)
-            Return s
-        End Function
 
         Protected Overrides Sub InsertItem(index As Integer, item As Series)
-            MyBase.InsertItem(index, item)
             item.Points.Owner = owner
-            owner.Invalidate()
-        End Sub
-
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            owner.Invalidate()
+            MyBase.InsertItem(index, item)
         End Sub
     End Class
 
     Public Class ChartArea
-        Public Property Name As String = ""
+        Inherits ChartNamedElement
         Public ReadOnly Property AxisX As New Axis
         Public ReadOnly Property AxisY As New Axis
         Public ReadOnly Property Position As New ElementPosition
@@ -216,12 +204,12 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Class
 
     Public Class Legend
-        Public Property Name As String = ""
+        Inherits ChartNamedElement
         Public Property Enabled As Boolean = True
     End Class
 
     Public Class Series
-        Public Property Name As String = ""
+        Inherits ChartNamedElement
         Public Property ChartArea As String = ""
         Public Property Legend As String = ""
         Public Property LegendText As String = ""
