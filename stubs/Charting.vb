@@ -1,7 +1,9 @@
 ' Stand-in for System.Windows.Forms.DataVisualization.Charting: Mono's assembly of that name throws
 ' from Chart.BeginInit, and no served package holds a working one. It keeps what the program puts
 ' into it (chart areas, series and their points, found by name and by index) and draws each series
-' as a plain polyline in its chart area's inner plot rectangle. No labels, legends, ticks or grids.
+' as a plain polyline in its chart area's inner plot rectangle: x across the data, y between the
+' axis Minimum and Maximum where set and across the data otherwise. No labels, legends, ticks or
+' grids.
 Imports System.ComponentModel
 Imports System.Collections.ObjectModel
 
@@ -50,16 +52,15 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
-            If ChartAreas.Count = 0 Then Return
             For Each area As ChartArea In ChartAreas
                 Dim inArea = Series.Where(Function(s) ReferenceEquals(AreaOf(s), area) AndAlso s.Points.Count > 0).ToList()
                 If inArea.Count = 0 Then Continue For
                 Dim plot = PlotRectangle(area)
-                Dim xs = inArea.SelectMany(Function(s) s.Points).Select(Function(p) p.XValue).Where(Function(v) Not Double.IsNaN(v)).ToList()
+                Dim xs = inArea.SelectMany(Function(s) s.Points).Select(Function(p) p.XValue).ToList()
                 Dim ys = inArea.SelectMany(Function(s) s.Points).Select(Function(p) p.YValues(0)).Where(Function(v) Not Double.IsNaN(v)).ToList()
-                If xs.Count = 0 OrElse ys.Count = 0 Then Continue For
-                Dim xMin = If(Double.IsNaN(area.AxisX.Minimum), xs.Min(), area.AxisX.Minimum)
-                Dim xMax = If(Double.IsNaN(area.AxisX.Maximum), xs.Max(), area.AxisX.Maximum)
+                If ys.Count = 0 Then Continue For
+                Dim xMin = xs.Min()
+                Dim xMax = xs.Max()
                 Dim yMin = If(Double.IsNaN(area.AxisY.Minimum), ys.Min(), area.AxisY.Minimum)
                 Dim yMax = If(Double.IsNaN(area.AxisY.Maximum), ys.Max(), area.AxisY.Maximum)
                 If xMax = xMin Then xMax = xMin + 1
@@ -70,7 +71,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                         Dim line As New List(Of PointF)
                         For Each p In s.Points
                             Dim y = p.YValues(0)
-                            If Double.IsNaN(y) OrElse Double.IsNaN(p.XValue) Then
+                            If Double.IsNaN(y) Then
                                 DrawLine(e.Graphics, pen, line)
                                 Continue For
                             End If
