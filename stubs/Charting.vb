@@ -15,13 +15,10 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Enum
 
     Public Enum ChartDashStyle
-        NotSet
         Dash
-        Solid
     End Enum
 
     Public Enum ChartColorPalette
-        None
         EarthTones
     End Enum
 
