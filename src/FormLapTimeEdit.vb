@@ -3,6 +3,9 @@
 ''' </summary>
 Public Class FormLapTimeEdit
 
+    ' The records' laps as they were when the dialog was shown.
+    Private lapsAtShown() As UShort
+
     ' ラップタイムをセットする
     Private Sub SetLapTime()
         Dim txt() As String
@@ -34,8 +37,8 @@ Public Class FormLapTimeEdit
                 For s = initStartIndex To Math.Truncate((CDbl(txt(i)) * 100)) + initStartIndex
                     ' Lap times that run past the data are cut off at the last sample.
                     If s < data.DataDetailList.Count() Then
-                        ' This writes straight into FormMain.mainData, and Cancel does not undo
-                        ' it.
+                        ' This writes straight into FormMain.mainData; closing without OK puts
+                        ' back the laps kept when the dialog was shown.
                         data.DataDetailList(s).Lap = i
                         initStartIndex = s
                     End If
@@ -120,6 +123,7 @@ Public Class FormLapTimeEdit
     End Sub
 
     Private Sub FormLapTimeEdit_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+        lapsAtShown = FormMain.mainData.DataDetailList.Select(Function(d) d.Lap).ToArray()
         UpdateChart()
         UpdateLapList()
     End Sub
@@ -139,5 +143,13 @@ Public Class FormLapTimeEdit
     Private Sub ButtonCancel_Click(sender As Object, e As EventArgs) Handles ButtonCancel.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
+    End Sub
+
+    Private Sub FormLapTimeEdit_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        If Me.DialogResult <> Windows.Forms.DialogResult.OK Then
+            For s = 0 To lapsAtShown.Count - 1
+                FormMain.mainData.DataDetailList(s).Lap = lapsAtShown(s)
+            Next
+        End If
     End Sub
 End Class

@@ -282,6 +282,17 @@ Public Class JobTests
         AnswerDialogs(AddressOf form.ButtonLapTimeEsit.PerformClick,
             Sub(dialog)
                 Dim edit = DirectCast(dialog, FormLapTimeEdit)
+                edit.TextBoxLapTimeList.Text = "2.00" & vbLf & "10.00"
+                edit.Button1.PerformClick()
+                edit.ButtonCancel.PerformClick()
+            End Sub)
+        Assert.Equal(1US, form.mainData.DataDetailList(198).Lap)
+        Assert.Equal(4US, form.mainData.DataDetailList(3800).Lap)
+        Assert.False(File.Exists(fileName & ".bak"))
+
+        AnswerDialogs(AddressOf form.ButtonLapTimeEsit.PerformClick,
+            Sub(dialog)
+                Dim edit = DirectCast(dialog, FormLapTimeEdit)
                 Assert.Equal("1.00" & vbCrLf & "12.00" & vbCrLf & "11.50" & vbCrLf & "13.50" & vbCrLf, edit.TextBoxLapTimeList.Text)
                 Assert.Equal(1150, edit.Chart1.Series("RPM2").Points.Count)
                 ' Enter in a text box gives a bare line feed under Mono.
