@@ -165,7 +165,7 @@ Partial Public Class FormMain
             ComboBoxGMaxLong.SelectedIndex = .GChartLongMaxIndex
             gMaxLong = CDbl(ComboBoxGMaxLong.Items(.GChartLongMaxIndex))
             ComboBoxGMaxLat.SelectedIndex = .GChartLatMaxIndex
-            gMaxLat = CDbl(ComboBoxGMaxLong.Items(.GChartLatMaxIndex))
+            gMaxLat = CDbl(ComboBoxGMaxLat.Items(.GChartLatMaxIndex))
 
             ComboBoxBattRange.SelectedIndex = .BattRange
             ComboBoxCurrentRange.SelectedIndex = .CurrentRange
