@@ -40,13 +40,13 @@ Public Module v2t
                 ' The final row has no next row to take a slope from, so its temperature is
                 ' returned as it stands.
                 If n >= v2tMap.Count - 1 Then Return ret
-                ' The slope comes from the gap between row n and the next lower row. The result is
-                ' moved one degree down for each deltaV that pVolt lies above row n. Example:
-                ' pVolt 1.2600 matches 1.2500 at 25.0, and deltaV = 1.2500 - 1.2260 = 0.0240, so
-                ' ret = 25.0 - 0.0100 / 0.0240, about 24.58.
-                Dim deltaV As Double = v2tMap(n).volt - v2tMap(n + 1).volt
-                ' Above the first row the same rule extrapolates below -20. For 2.2230, ret =
-                ' -20.0 - 0.0140 / 0.0140 = -21.0.
+                ' The slope comes from the gap between row n and the row above it, the segment
+                ' pVolt lies in. The result is moved one degree down for each deltaV that pVolt
+                ' lies above row n. Example: pVolt 1.2600 matches 1.2500 at 25.0, and deltaV =
+                ' 1.2740 - 1.2500 = 0.0240, so ret = 25.0 - 0.0100 / 0.0240, about 24.58.
+                Dim deltaV As Double = If(n > 0, v2tMap(n - 1).volt - v2tMap(n).volt, v2tMap(n).volt - v2tMap(n + 1).volt)
+                ' Above the first row there is no row above, so the gap to the next lower row
+                ' extrapolates below -20. For 2.2230, ret = -20.0 - 0.0140 / 0.0140 = -21.0.
                 ret -= 1.0 * (pVolt - v2tMap(n).volt) / deltaV
                 Exit For
             End If

@@ -85,6 +85,9 @@ Public Class RuleTests
         Assert.Equal(25.0, v2t.Volt2Temp(1.2500001), 4)
         Assert.Equal(25.0 - 0.01 / 0.024, v2t.Volt2Temp(1.26), 9)
         Assert.Equal(-21.0, v2t.Volt2Temp(2.223), 9)
+        ' The slope is that of the segment the reading lies in, also where two rows share a voltage.
+        Assert.Equal(140.0, v2t.Volt2Temp(0.1), 9)
+        Assert.Equal(178.5, v2t.Volt2Temp(0.0505), 6)
         Assert.Equal(0.0, v2t.Volt2Temp(0))
         Assert.Equal(0.0, v2t.Volt2Temp(Double.NaN))
         Assert.Equal(0.0, v2t.Volt2Temp(0.04))
