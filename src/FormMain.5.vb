@@ -534,6 +534,9 @@ Partial Public Class FormMain
                     End If
                     st = mainData.LapSumDataList(sectNo).sectorTimeList(selectedSector).StartRecNo
                     ed = mainData.LapSumDataList(sectNo).sectorTimeList(selectedSector).EndRecNo
+                Else
+                    ' The trailing entry has no sectors, so it is skipped too.
+                    Exit Sub
                 End If
             End If
 

@@ -143,6 +143,11 @@ Public Class JobTests
 
         form.ButtonSectA.PerformClick()
         Assert.Equal(1150, form.Chart1.Series("RPM").Points.Count)
+
+        ' The entry after the last lap has no sectors.
+        form.ButtonSect1.PerformClick()
+        form.ComboBoxMainLap.SelectedIndex = 4
+        Assert.Equal(0, form.Chart1.Series("RPM").Points.Count)
     End Sub
 
     <Fact>
