@@ -154,8 +154,7 @@ Partial Public Class FormMain
 
             Else
 
-                ' The extra item after the laps has no sectors. Neither bound is set for it here,
-                ' so both stay at 0.
+                ' The extra item after the laps has no sectors, so nothing is plotted for it.
                 If selectedLap < refData.LapSumDataList.Count Then
                     ' Laps can hold fewer sectors than the selected index, so this check keeps the
                     ' lookup in range.
@@ -164,6 +163,8 @@ Partial Public Class FormMain
 
                     endAt = refData.LapSumDataList(selectedLap).sectorTimeList(selectedSector).EndRecNo
 
+                Else
+                    Exit Sub
                 End If
             End If
         End If
