@@ -66,9 +66,8 @@ Partial Public Class FormMain
             .Series("Time5").BorderWidth = 3
 
             With .ChartAreas("LapTime").AxisY
-                ' The lap time box must hold text that CDbl accepts under the current culture.
-                ' Empty or non-numeric text throws here, before any point is plotted.
-                .Minimum = CDbl(TextBoxLapTimeMin.Text)
+                ' Empty or non-numeric text in the lap time box falls back to 15, as SaveConfig does.
+                .Minimum = If(IsNumeric(TextBoxLapTimeMin.Text), CDbl(TextBoxLapTimeMin.Text), 15)
                 ' The visible window is always 2.5 wide above the entered minimum. For example,
                 ' 30.0 shows 30.0 to 32.5.
                 .Maximum = .Minimum + 2.5

@@ -110,19 +110,19 @@ Partial Public Class FormMain
             .RecVolt = CheckBoxRecV.Checked
             .GFilter = CheckBoxGFilter.Checked
             .RPMFilter = CheckBoxRpmFilter.Checked
-            ' An empty box falls back to a default: 20 for RPM max, 0 for RPM min, 15 for lap
-            ' time. Non-numeric text makes CInt throw, since only the empty case has a fallback.
-            If TextBoxRpmRange.Text <> "" Then
+            ' An empty or non-numeric box falls back to a default: 20 for RPM max, 0 for RPM min,
+            ' 15 for lap time.
+            If IsNumeric(TextBoxRpmRange.Text) Then
                 My.Settings.RPMMax = CInt(TextBoxRpmRange.Text)
             Else
                 .RPMMax = 20
             End If
-            If TextBoxRpmRangeMin.Text <> "" Then
+            If IsNumeric(TextBoxRpmRangeMin.Text) Then
                 My.Settings.RPMMin = CInt(TextBoxRpmRangeMin.Text)
             Else
                 .RPMMin = 0
             End If
-            If TextBoxLapTimeMin.Text <> "" Then
+            If IsNumeric(TextBoxLapTimeMin.Text) Then
                 My.Settings.LapTime = CInt(TextBoxLapTimeMin.Text)
             Else
                 .LapTime = 15

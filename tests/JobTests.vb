@@ -193,6 +193,15 @@ Public Class JobTests
         Assert.Equal(0, Settings.RPMMin)
         Assert.Equal(15, Settings.LapTime)
         Assert.Equal(20000.0, form.Chart1.ChartAreas("ChartAreaRPM").AxisY.Maximum)
+
+        ' Non-numeric text falls back too, and the summary takes the default lap time.
+        form.TextBoxRpmRange.Text = "abc"
+        form.TabControl1.SelectedTab = form.TabPageSummary
+        Assert.Equal(15.0, form.ChartSum1.ChartAreas("LapTime").AxisY.Minimum)
+        form.CheckBoxAccZ.Checked = True
+        form.Close()
+        Assert.True(Settings.AccZ)
+        Assert.Equal(20, Settings.RPMMax)
     End Sub
 
     <Fact>
