@@ -95,7 +95,7 @@ Partial Class DialogSummary
         '
         'OpenFileDialogDatFile
         '
-        Me.OpenFileDialogDatFile.Filter = """Data File(*.DAT;*.dat)|*.dat;*.Dat"""
+        Me.OpenFileDialogDatFile.Filter = "Data File(*.DAT;*.dat)|*.dat;*.Dat"
         '
         'TextBoxFileName2
         '

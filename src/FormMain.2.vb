@@ -287,7 +287,7 @@ Partial Public Class FormMain
         '
         'OpenFileDialogDatFile
         '
-        Me.OpenFileDialogDatFile.Filter = """Data File(*.DAT;*.dat)|*.dat;*.Dat"""
+        Me.OpenFileDialogDatFile.Filter = "Data File(*.DAT;*.dat)|*.dat;*.Dat"
         '
         'TextBoxFileNameMain
         '
@@ -2462,7 +2462,7 @@ Partial Public Class FormMain
         'OpenFileDialogMovFile
         '
         Me.OpenFileDialogMovFile.FileName = "sample.mov"
-        Me.OpenFileDialogMovFile.Filter = """Movie Files|*.mov;*.avi;*.mp4|All files|*.*"""
+        Me.OpenFileDialogMovFile.Filter = "Movie Files|*.mov;*.avi;*.mp4|All files|*.*"
         '
         'TextBoxLapsAndTimeMain
         '
