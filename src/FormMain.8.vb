@@ -356,8 +356,8 @@ Partial Public Class FormMain
     Private Sub ButtonMovPlay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMovPlay.Click
 
         ' SetMovPos indexes LapSumDataList by the selected lap, so it must not run with no
-        ' selection.
-        If ComboBoxMainLap.SelectedIndex = -1 Then
+        ' selection, nor for the entry after the last lap, which has no lap time.
+        If ComboBoxMainLap.SelectedIndex = -1 Or ComboBoxMainLap.SelectedIndex >= mainData.LapSumDataList.Count Then
             Exit Sub
         End If
 

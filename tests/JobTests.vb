@@ -402,6 +402,9 @@ Public Class JobTests
 
         nextStart.ButtonMovPlay.PerformClick()
         Assert.False(nextStart.TimerMovStop.Enabled)
+        nextStart.ComboBoxMainLap.SelectedIndex = 4
+        nextStart.ButtonMovPlay.PerformClick()
+        Assert.False(nextStart.TimerMovStop.Enabled)
 
         nextStart.ComboBoxMainLap.SelectedIndex = 2
         nextStart.ButtonMovPlay.PerformClick()
