@@ -7,7 +7,7 @@ Partial Public Class FormMain
     '--------------------------------------------------------------------------
 
     'グラフの各軸の属性設定
-    Private Sub DrowChartInitAxisChart1()
+    Private Sub DrawChartInitAxisChart1()
         ' Each ChartAreas lookup by name must match an area defined on Chart1. The Y limits come
         ' from My.Settings, gMaxLong, gMaxLat and mainData, so those must hold their values before
         ' this is called.
@@ -280,7 +280,7 @@ Partial Public Class FormMain
 
 
     '各グラフの位置設定
-    Private Sub DrowChartInitPosChart1()
+    Private Sub DrawChartInitPosChart1()
 
         ' All five areas get the same full-chart Position, and only their InnerPlotPosition Y
         ' differs. They therefore overlap as layers, and each plot shows in its own horizontal
@@ -377,7 +377,7 @@ Partial Public Class FormMain
     ''' This uses the same layering as Chart1. The four areas share one Position, and
     ''' InnerPlotPosition Y alone places each plot.
     ''' </summary>
-    Private Sub DrowChartInitPosChart2()
+    Private Sub DrawChartInitPosChart2()
         With Me.Chart2
             Dim LengthY As Double '作図単位長　Fontsizeは１に近いほどよい pixel
             Dim LengthX As Double '作図単位長 Fontsizeは１に近いほどよい pixel
@@ -451,7 +451,7 @@ Partial Public Class FormMain
         End With
     End Sub
 
-    Private Sub DrowChartInitAxisChart2()
+    Private Sub DrawChartInitAxisChart2()
         ' The temperature, voltage and current scales come from the current SelectedIndex of the
         ' range combo boxes. This must run again after a selection changes for the new scale to
         ' show.
@@ -761,7 +761,7 @@ Partial Public Class FormMain
         LengthY = Math.Truncate((Chart1.Height - LeftSpace) / 5 * 0.95)
 
         ' The multipliers 0.5 to 4.5 put each image's bottom edge at the middle of band 0 to 4,
-        ' matching the order RPM, Long, Lat, TH, ST in which DrowChartInitPosChart1 stacks the
+        ' matching the order RPM, Long, Lat, TH, ST in which DrawChartInitPosChart1 stacks the
         ' areas. With height 500, a 30-pixel-high PictureBoxRpm gets Top CInt(20 + 45.5 - 30) =
         ' 36, since CInt rounds halves to even.
         PictureBoxRpm.Top = CInt(LeftSpace + LengthY * 0.5 - PictureBoxRpm.Height)

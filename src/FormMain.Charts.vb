@@ -95,24 +95,24 @@ Partial Public Class FormMain
                 ComboBoxRefLap.Items.Add(ii.ToString("00") & "L " & .LapSumDataList(ii).lapTime.ToString("0.00") & mark)
             Next
             ' One extra item is added after the laps, at index equal to the lap count.
-            ' DrowChartRef treats it as the data after the last lap. With no laps this is the only
+            ' DrawChartRef treats it as the data after the last lap. With no laps this is the only
             ' item, "00L ".
             ComboBoxRefLap.Items.Add(.LapSumDataList.Count.ToString("00") & "L ")
 
         End With
 
-        ' The lap list was just cleared, so DrowChartRef finds no selection and the reference
+        ' The lap list was just cleared, so DrawChartRef finds no selection and the reference
         ' series stay empty until a lap is chosen.
-        DrowChart()
+        DrawChart()
 
         UpdateLapsRef()
 
     End Sub
     ''' <summary>
     ''' Plots the selected lap or sector of the reference run into the "...Ref" series created by
-    ''' DrowChartInit.
+    ''' DrawChartInit.
     ''' </summary>
-    Private Sub DrowChartRef()
+    Private Sub DrawChartRef()
 
         ' The reference series exist only when a reference file name is set, so nothing can be
         ' plotted without one.
@@ -195,7 +195,7 @@ Partial Public Class FormMain
                 Chart1.Series("LongAccRef").Points.AddXY(recNo / 100, refData.LongAcc(ii, 5))
                 Chart1.Series("LatAccRef").Points.AddXY(recNo / 100, refData.LatAcc(ii, 5))
                 ' "VertAccRef" and "VectAccRef" are only added when these boxes were checked in
-                ' DrowChartInit. These conditions must match those, or the series lookup by name
+                ' DrawChartInit. These conditions must match those, or the series lookup by name
                 ' fails.
                 If CheckBoxAccZ.Checked Then
                     Chart1.Series("VertAccRef").Points.AddXY(recNo / 100, refData.VertAcc(ii, 5))
@@ -222,7 +222,7 @@ Partial Public Class FormMain
             Chart2.Series("Temp2Ref").Points.AddXY(recNo / 100, refData.DataDetailList(ii).Temp2)
 
             Chart2.Series("VoltRef").Points.AddXY(recNo / 100, refData.DataDetailList(ii).BattV)
-            ' "RecVRef" exists only under the same check in DrowChartInit.
+            ' "RecVRef" exists only under the same check in DrawChartInit.
             If CheckBoxRecV.Checked Then Chart2.Series("RecVRef").Points.AddXY(recNo / 100, refData.DataDetailList(ii).RecV)
             Chart2.Series("CurrentRef").Points.AddXY(recNo / 100, refData.DataDetailList(ii).Current)
 
@@ -235,16 +235,16 @@ Partial Public Class FormMain
 
     End Sub
 
-    Private Sub DrowChart()
+    Private Sub DrawChart()
 
         ' The wait cursor stays until the redraw finishes.
         Cursor.Current = Cursors.WaitCursor
 
         ' Init must come first. It clears every series and creates the named ones that
-        ' DrowChartRef and DrowChartMain add points to.
-        DrowChartInit()
-        DrowChartRef()
-        DrowChartMain()
+        ' DrawChartRef and DrawChartMain add points to.
+        DrawChartInit()
+        DrawChartRef()
+        DrawChartMain()
 
         MoveAxisTitle()
 
@@ -256,7 +256,7 @@ Partial Public Class FormMain
     ''' Rebuilds both charts from scratch on every redraw. Series names here are the keys the
     ''' drawing routines look up, so a rename must be made in both places.
     ''' </summary>
-    Private Sub DrowChartInit()
+    Private Sub DrawChartInit()
 
         With Chart1
             .Series.Clear()
@@ -453,11 +453,11 @@ Partial Public Class FormMain
         End If
 
         ' Axis and position setup run last, after all areas and series exist.
-        DrowChartInitAxisChart1()
-        DrowChartInitAxisChart2()
+        DrawChartInitAxisChart1()
+        DrawChartInitAxisChart2()
 
-        DrowChartInitPosChart1()
-        DrowChartInitPosChart2()
+        DrawChartInitPosChart1()
+        DrawChartInitPosChart2()
 
     End Sub
 

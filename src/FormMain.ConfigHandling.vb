@@ -40,7 +40,7 @@ Partial Public Class FormMain
                     SaveConfig()
                 End If
                 If changeConfig Then
-                    DrowChart()
+                    DrawChart()
                     ' This is the only place the flag is reset.
                     changeConfig = False
                 End If
@@ -51,7 +51,7 @@ Partial Public Class FormMain
                 If changeConfig Then
                     SaveConfig()
                 End If
-                DrowSummary()
+                DrawSummary()
         End Select
     End Sub
 
@@ -83,7 +83,7 @@ Partial Public Class FormMain
 
     Private Sub ButtonSummartDataLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSummartDataLoad.Click
         If DialogSummary.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            DrowSummary()
+            DrawSummary()
         End If
     End Sub
 

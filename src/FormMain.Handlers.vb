@@ -6,7 +6,7 @@ Partial Public Class FormMain
         ' Skips the redraw when the selection is cleared to -1.
         If ComboBoxRefLap.SelectedIndex > -1 Then
 
-            DrowChart()
+            DrawChart()
 
         End If
 
@@ -16,7 +16,7 @@ Partial Public Class FormMain
 
         If ComboBoxMainLap.SelectedIndex > -1 Then
 
-            DrowChart()
+            DrawChart()
 
         End If
 
@@ -24,13 +24,13 @@ Partial Public Class FormMain
 
     Private Sub PictureBoxClearMain_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxClearMain.MouseClick
 
-        ' Data is cleared before DrowChart so the redraw no longer shows the main lap.
+        ' Data is cleared before DrawChart so the redraw no longer shows the main lap.
         mainData.ClearData()
         TextBoxFileNameMain.Text = ""
         TextBoxLapsAndTimeMain.Text = ""
         ComboBoxMainLap.Items.Clear()
         DataInfoClearMain()
-        DrowChart()
+        DrawChart()
         UpdateLapsMain()
 
     End Sub
@@ -55,13 +55,13 @@ Partial Public Class FormMain
 
     Private Sub PictureBoxClearRef_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBoxClearRef.MouseClick
 
-        ' Data is cleared before DrowChart so the redraw no longer shows the reference lap.
+        ' Data is cleared before DrawChart so the redraw no longer shows the reference lap.
         refData.ClearData()
         TextBoxFileNameRef.Text = ""
         TextBoxLapsAndTimeRef.Text = ""
         ComboBoxRefLap.Items.Clear()
         DataInfoClearRef()
-        DrowChart()
+        DrawChart()
         UpdateLapsRef()
 
     End Sub
@@ -824,7 +824,7 @@ Partial Public Class FormMain
         selectedSector = -1
         sectorSelectButtonClearAll()
         buttonSelectColor(ButtonSectA)
-        DrowChart()
+        DrawChart()
 
     End Sub
 
@@ -833,7 +833,7 @@ Partial Public Class FormMain
         selectedSector = 0
         sectorSelectButtonClearAll()
         buttonSelectColor(ButtonSect1)
-        DrowChart()
+        DrawChart()
 
     End Sub
 

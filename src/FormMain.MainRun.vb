@@ -113,11 +113,11 @@ Partial Public Class FormMain
                 End With
             Next
             ' This extra entry stands for the part of the run after the last completed lap. It has
-            ' no time. DrowChartMain treats index = LapSumDataList.Count as that part.
+            ' no time. DrawChartMain treats index = LapSumDataList.Count as that part.
             ComboBoxMainLap.Items.Add(.LapSumDataList.Count.ToString("00") + "L ")
 
         End With
-        DrowChart()
+        DrawChart()
         UpdateLapsMain()
     End Sub
 
@@ -464,7 +464,7 @@ Partial Public Class FormMain
     ''' Plots the selected lap, sector or trailing part of mainData into Chart1 and Chart2, and
     ''' fills the summary boxes for that range. With no file loaded it only clears the boxes.
     ''' </summary>
-    Private Sub DrowChartMain()
+    Private Sub DrawChartMain()
 
         If mainData.FileName = "" Then
             TextBoxRpmMax.Text = ""
@@ -662,7 +662,7 @@ Partial Public Class FormMain
 
     Private Sub HScrollBarLap_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        DrowChart()
+        DrawChart()
 
     End Sub
 

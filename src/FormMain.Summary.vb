@@ -13,7 +13,7 @@ Partial Public Class FormMain
     ''' for each of the five files. Series, chart areas and axis settings are all recreated, so a
     ''' range picked on an earlier call cannot carry over into the new view.
     ''' </summary>
-    Private Sub DrowSummary()
+    Private Sub DrawSummary()
 
         ' File slot N uses colour N on every chart, so one file keeps the same colour across all
         ' eight charts. Changing a colour here changes it everywhere at once.
@@ -758,92 +758,92 @@ Partial Public Class FormMain
         For i As Integer = 1 To DialogSummary.data1.LapSumDataList.Count - 1
             ' data1 is used with no check for Nothing. Each of data1 to data5 must exist before
             ' this runs, even for a slot with no file chosen.
-            Dim DrowData As CLapSummaryData = DialogSummary.data1.LapSumDataList(i)
+            Dim DrawData As CLapSummaryData = DialogSummary.data1.LapSumDataList(i)
 
             ' The same i is the X value on every chart, so lap N of every file lines up vertically
             ' across all eight charts. Files with different lap counts give series of different
             ' lengths.
-            ChartSum1.Series("Time1").Points.AddXY(i, DrowData.lapTime)
-            ChartSum2.Series("GMax1").Points.AddXY(i, DrowData.gMax)
-            ChartSum3.Series("Max1").Points.AddXY(i, DrowData.rpmFMax)
-            ChartSum3.Series("Min1").Points.AddXY(i, DrowData.rpmFMin)
-            ChartSum3.Series("Ave1").Points.AddXY(i, DrowData.rpmFAve)
-            ChartSum4.Series("THP1").Points.AddXY(i, DrowData.thP)
-            ChartSum5.Series("Temp1-1").Points.AddXY(i, DrowData.temp1Ave)
-            ChartSum5.Series("Temp1-2").Points.AddXY(i, DrowData.temp2Ave)
-            ChartSum6.Series("BattV1").Points.AddXY(i, DrowData.battVAve)
-            ChartSum7.Series("Cur1").Points.AddXY(i, DrowData.curAve)
-            ChartSum8.Series("mAh1").Points.AddXY(i, DrowData.mAH)
+            ChartSum1.Series("Time1").Points.AddXY(i, DrawData.lapTime)
+            ChartSum2.Series("GMax1").Points.AddXY(i, DrawData.gMax)
+            ChartSum3.Series("Max1").Points.AddXY(i, DrawData.rpmFMax)
+            ChartSum3.Series("Min1").Points.AddXY(i, DrawData.rpmFMin)
+            ChartSum3.Series("Ave1").Points.AddXY(i, DrawData.rpmFAve)
+            ChartSum4.Series("THP1").Points.AddXY(i, DrawData.thP)
+            ChartSum5.Series("Temp1-1").Points.AddXY(i, DrawData.temp1Ave)
+            ChartSum5.Series("Temp1-2").Points.AddXY(i, DrawData.temp2Ave)
+            ChartSum6.Series("BattV1").Points.AddXY(i, DrawData.battVAve)
+            ChartSum7.Series("Cur1").Points.AddXY(i, DrawData.curAve)
+            ChartSum8.Series("mAh1").Points.AddXY(i, DrawData.mAH)
 
         Next i
 
         ' Slots 2 to 5 repeat the loop for slot 1. Each must name its own series exactly as it was
         ' added above, because looking up a series name that is not in the collection fails.
         For i As Integer = 1 To DialogSummary.data2.LapSumDataList.Count - 1
-            Dim DrowData As CLapSummaryData = DialogSummary.data2.LapSumDataList(i)
+            Dim DrawData As CLapSummaryData = DialogSummary.data2.LapSumDataList(i)
 
-            ChartSum1.Series("Time2").Points.AddXY(i, DrowData.lapTime)
-            ChartSum2.Series("GMax2").Points.AddXY(i, DrowData.gMax)
-            ChartSum3.Series("Max2").Points.AddXY(i, DrowData.rpmFMax)
-            ChartSum3.Series("Min2").Points.AddXY(i, DrowData.rpmFMin)
-            ChartSum3.Series("Ave2").Points.AddXY(i, DrowData.rpmFAve)
-            ChartSum4.Series("THP2").Points.AddXY(i, DrowData.thP)
-            ChartSum5.Series("Temp2-1").Points.AddXY(i, DrowData.temp1Ave)
-            ChartSum5.Series("Temp2-2").Points.AddXY(i, DrowData.temp2Ave)
-            ChartSum6.Series("BattV2").Points.AddXY(i, DrowData.battVAve)
-            ChartSum7.Series("Cur2").Points.AddXY(i, DrowData.curAve)
-            ChartSum8.Series("mAh2").Points.AddXY(i, DrowData.mAH)
+            ChartSum1.Series("Time2").Points.AddXY(i, DrawData.lapTime)
+            ChartSum2.Series("GMax2").Points.AddXY(i, DrawData.gMax)
+            ChartSum3.Series("Max2").Points.AddXY(i, DrawData.rpmFMax)
+            ChartSum3.Series("Min2").Points.AddXY(i, DrawData.rpmFMin)
+            ChartSum3.Series("Ave2").Points.AddXY(i, DrawData.rpmFAve)
+            ChartSum4.Series("THP2").Points.AddXY(i, DrawData.thP)
+            ChartSum5.Series("Temp2-1").Points.AddXY(i, DrawData.temp1Ave)
+            ChartSum5.Series("Temp2-2").Points.AddXY(i, DrawData.temp2Ave)
+            ChartSum6.Series("BattV2").Points.AddXY(i, DrawData.battVAve)
+            ChartSum7.Series("Cur2").Points.AddXY(i, DrawData.curAve)
+            ChartSum8.Series("mAh2").Points.AddXY(i, DrawData.mAH)
 
         Next i
 
         For i As Integer = 1 To DialogSummary.data3.LapSumDataList.Count - 1
-            Dim DrowData As CLapSummaryData = DialogSummary.data3.LapSumDataList(i)
+            Dim DrawData As CLapSummaryData = DialogSummary.data3.LapSumDataList(i)
 
-            ChartSum1.Series("Time3").Points.AddXY(i, DrowData.lapTime)
-            ChartSum2.Series("GMax3").Points.AddXY(i, DrowData.gMax)
-            ChartSum3.Series("Max3").Points.AddXY(i, DrowData.rpmFMax)
-            ChartSum3.Series("Min3").Points.AddXY(i, DrowData.rpmFMin)
-            ChartSum3.Series("Ave3").Points.AddXY(i, DrowData.rpmFAve)
-            ChartSum4.Series("THP3").Points.AddXY(i, DrowData.thP)
-            ChartSum5.Series("Temp3-1").Points.AddXY(i, DrowData.temp1Ave)
-            ChartSum5.Series("Temp3-2").Points.AddXY(i, DrowData.temp2Ave)
-            ChartSum6.Series("BattV3").Points.AddXY(i, DrowData.battVAve)
-            ChartSum7.Series("Cur3").Points.AddXY(i, DrowData.curAve)
-            ChartSum8.Series("mAh3").Points.AddXY(i, DrowData.mAH)
+            ChartSum1.Series("Time3").Points.AddXY(i, DrawData.lapTime)
+            ChartSum2.Series("GMax3").Points.AddXY(i, DrawData.gMax)
+            ChartSum3.Series("Max3").Points.AddXY(i, DrawData.rpmFMax)
+            ChartSum3.Series("Min3").Points.AddXY(i, DrawData.rpmFMin)
+            ChartSum3.Series("Ave3").Points.AddXY(i, DrawData.rpmFAve)
+            ChartSum4.Series("THP3").Points.AddXY(i, DrawData.thP)
+            ChartSum5.Series("Temp3-1").Points.AddXY(i, DrawData.temp1Ave)
+            ChartSum5.Series("Temp3-2").Points.AddXY(i, DrawData.temp2Ave)
+            ChartSum6.Series("BattV3").Points.AddXY(i, DrawData.battVAve)
+            ChartSum7.Series("Cur3").Points.AddXY(i, DrawData.curAve)
+            ChartSum8.Series("mAh3").Points.AddXY(i, DrawData.mAH)
 
         Next i
 
         For i As Integer = 1 To DialogSummary.data4.LapSumDataList.Count - 1
-            Dim DrowData As CLapSummaryData = DialogSummary.data4.LapSumDataList(i)
+            Dim DrawData As CLapSummaryData = DialogSummary.data4.LapSumDataList(i)
 
-            ChartSum1.Series("Time4").Points.AddXY(i, DrowData.lapTime)
-            ChartSum2.Series("GMax4").Points.AddXY(i, DrowData.gMax)
-            ChartSum3.Series("Max4").Points.AddXY(i, DrowData.rpmFMax)
-            ChartSum3.Series("Min4").Points.AddXY(i, DrowData.rpmFMin)
-            ChartSum3.Series("Ave4").Points.AddXY(i, DrowData.rpmFAve)
-            ChartSum4.Series("THP4").Points.AddXY(i, DrowData.thP)
-            ChartSum5.Series("Temp4-1").Points.AddXY(i, DrowData.temp1Ave)
-            ChartSum5.Series("Temp4-2").Points.AddXY(i, DrowData.temp2Ave)
-            ChartSum6.Series("BattV4").Points.AddXY(i, DrowData.battVAve)
-            ChartSum7.Series("Cur4").Points.AddXY(i, DrowData.curAve)
-            ChartSum8.Series("mAh4").Points.AddXY(i, DrowData.mAH)
+            ChartSum1.Series("Time4").Points.AddXY(i, DrawData.lapTime)
+            ChartSum2.Series("GMax4").Points.AddXY(i, DrawData.gMax)
+            ChartSum3.Series("Max4").Points.AddXY(i, DrawData.rpmFMax)
+            ChartSum3.Series("Min4").Points.AddXY(i, DrawData.rpmFMin)
+            ChartSum3.Series("Ave4").Points.AddXY(i, DrawData.rpmFAve)
+            ChartSum4.Series("THP4").Points.AddXY(i, DrawData.thP)
+            ChartSum5.Series("Temp4-1").Points.AddXY(i, DrawData.temp1Ave)
+            ChartSum5.Series("Temp4-2").Points.AddXY(i, DrawData.temp2Ave)
+            ChartSum6.Series("BattV4").Points.AddXY(i, DrawData.battVAve)
+            ChartSum7.Series("Cur4").Points.AddXY(i, DrawData.curAve)
+            ChartSum8.Series("mAh4").Points.AddXY(i, DrawData.mAH)
 
         Next i
 
         For i As Integer = 1 To DialogSummary.data5.LapSumDataList.Count - 1
-            Dim DrowData As CLapSummaryData = DialogSummary.data5.LapSumDataList(i)
+            Dim DrawData As CLapSummaryData = DialogSummary.data5.LapSumDataList(i)
 
-            ChartSum1.Series("Time5").Points.AddXY(i, DrowData.lapTime)
-            ChartSum2.Series("GMax5").Points.AddXY(i, DrowData.gMax)
-            ChartSum3.Series("Max5").Points.AddXY(i, DrowData.rpmFMax)
-            ChartSum3.Series("Min5").Points.AddXY(i, DrowData.rpmFMin)
-            ChartSum3.Series("Ave5").Points.AddXY(i, DrowData.rpmFAve)
-            ChartSum4.Series("THP5").Points.AddXY(i, DrowData.thP)
-            ChartSum5.Series("Temp5-1").Points.AddXY(i, DrowData.temp1Ave)
-            ChartSum5.Series("Temp5-2").Points.AddXY(i, DrowData.temp2Ave)
-            ChartSum6.Series("BattV5").Points.AddXY(i, DrowData.battVAve)
-            ChartSum7.Series("Cur5").Points.AddXY(i, DrowData.curAve)
-            ChartSum8.Series("mAh5").Points.AddXY(i, DrowData.mAH)
+            ChartSum1.Series("Time5").Points.AddXY(i, DrawData.lapTime)
+            ChartSum2.Series("GMax5").Points.AddXY(i, DrawData.gMax)
+            ChartSum3.Series("Max5").Points.AddXY(i, DrawData.rpmFMax)
+            ChartSum3.Series("Min5").Points.AddXY(i, DrawData.rpmFMin)
+            ChartSum3.Series("Ave5").Points.AddXY(i, DrawData.rpmFAve)
+            ChartSum4.Series("THP5").Points.AddXY(i, DrawData.thP)
+            ChartSum5.Series("Temp5-1").Points.AddXY(i, DrawData.temp1Ave)
+            ChartSum5.Series("Temp5-2").Points.AddXY(i, DrawData.temp2Ave)
+            ChartSum6.Series("BattV5").Points.AddXY(i, DrawData.battVAve)
+            ChartSum7.Series("Cur5").Points.AddXY(i, DrawData.curAve)
+            ChartSum8.Series("mAh5").Points.AddXY(i, DrawData.mAH)
 
         Next i
 

@@ -2,12 +2,12 @@ Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
     Private Sub ButtonSect2_Click(sender As Object, e As EventArgs) Handles ButtonSect2.Click
-        ' Assigned before DrowChart runs, so a redraw that reads it sees the new sector.
+        ' Assigned before DrawChart runs, so a redraw that reads it sees the new sector.
         selectedSector = 1
         ' Clearing must come before highlighting, or the chosen button loses its colour too.
         sectorSelectButtonClearAll()
         buttonSelectColor(ButtonSect2)
-        DrowChart()
+        DrawChart()
     End Sub
 
 
@@ -15,7 +15,7 @@ Partial Public Class FormMain
         selectedSector = 2
         sectorSelectButtonClearAll()
         buttonSelectColor(ButtonSect3)
-        DrowChart()
+        DrawChart()
     End Sub
 
 
@@ -24,7 +24,7 @@ Partial Public Class FormMain
         sectorSelectButtonClearAll()
         buttonSelectColor(ButtonSect4)
       
-        DrowChart()
+        DrawChart()
     End Sub
 
 
@@ -33,7 +33,7 @@ Partial Public Class FormMain
         sectorSelectButtonClearAll()
         buttonSelectColor(ButtonSect5)
         
-        DrowChart()
+        DrawChart()
     End Sub
     ''' <summary>
     ''' A new sector button must be listed here, or it stays highlighted after another is chosen.
