@@ -25,7 +25,7 @@ Partial Public Class FormMain
     ''' Leaving any of these controls marks the config as changed, even without an edit. The check
     ''' boxes are tracked only through this handler.
     ''' </summary>
-    Private Sub LeaveForcus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxGFilter.Leave, CheckBoxAccZ.Leave, CheckBoxAccVect.Leave, TextBoxRpmRange.Leave, ComboBoxGMaxLong.Leave, ComboBoxBattRange.Leave, CheckBoxRpmFilter.Leave, TextBoxRpmRangeMin.Leave, ComboBoxGMaxLat.Leave
+    Private Sub LeaveFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBoxGFilter.Leave, CheckBoxAccZ.Leave, CheckBoxAccVect.Leave, TextBoxRpmRange.Leave, ComboBoxGMaxLong.Leave, ComboBoxBattRange.Leave, CheckBoxRpmFilter.Leave, TextBoxRpmRangeMin.Leave, ComboBoxGMaxLat.Leave
         changeConfig = True
     End Sub
 

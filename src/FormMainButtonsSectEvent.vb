@@ -40,15 +40,15 @@ Partial Public Class FormMain
     ''' </summary>
     Private Sub sectorSelectButtonClearAll()
 
-        buttonCleaarColor(ButtonSectA)
-        buttonCleaarColor(ButtonSect1)
-        buttonCleaarColor(ButtonSect2)
-        buttonCleaarColor(ButtonSect3)
-        buttonCleaarColor(ButtonSect4)
-        buttonCleaarColor(ButtonSect5)
+        buttonClearColor(ButtonSectA)
+        buttonClearColor(ButtonSect1)
+        buttonClearColor(ButtonSect2)
+        buttonClearColor(ButtonSect3)
+        buttonClearColor(ButtonSect4)
+        buttonClearColor(ButtonSect5)
 
     End Sub
-    Private Sub buttonCleaarColor(ByVal pButton As Button)
+    Private Sub buttonClearColor(ByVal pButton As Button)
         pButton.BackColor = SystemColors.Control
         pButton.ForeColor = SystemColors.ControlText
     End Sub
