@@ -39,7 +39,7 @@ Partial Public Class FormMain
 
             ' This shows the lap count, then "L ", then the run time text.
             TextBoxLapsAndTimeRef.Text = .Laps.ToString & "L " & .TimeStr
-            TextBoxDataFomatIDRef.Text = .DataHeader.DataFormatVer.ToString
+            TextBoxDataFormatIDRef.Text = .DataHeader.DataFormatVer.ToString
             TextBoxFirmwareIDRef.Text = .DataHeader.LoggerFirmVer.ToString.ToString
             TextBoxHeaderDateTimeRef.Text = .DataHeader.DataDate.ToString
             TextBoxFileDateTimeRef.Text = .DataHeader.FileDate.ToString

@@ -58,7 +58,7 @@ Partial Public Class FormMain
 #End Region
 
 #Region "DataList"
-    Private Sub ButtonLapTimeEsit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonLapTimeEsit.Click
+    Private Sub ButtonLapTimeEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonLapTimeEdit.Click
         If FormLapTimeEdit.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' Lap data is written before the reimport so that the reloaded data includes the
             ' edited laps.
@@ -81,7 +81,7 @@ Partial Public Class FormMain
         changeConfig = True
     End Sub
 
-    Private Sub ButtonSummartDataLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSummartDataLoad.Click
+    Private Sub ButtonSummaryDataLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSummaryDataLoad.Click
         If DialogSummary.ShowDialog() = Windows.Forms.DialogResult.OK Then
             DrawSummary()
         End If

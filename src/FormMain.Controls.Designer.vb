@@ -67,11 +67,11 @@ Partial Class FormMain
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents TextBoxHeaderDateTimeMain As System.Windows.Forms.TextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents TextBoxDataFomatIDMain As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxDataFormatIDMain As System.Windows.Forms.TextBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents TextBoxFirmwareIDMain As System.Windows.Forms.TextBox
     Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents ButtonLapTimeEsit As System.Windows.Forms.Button
+    Friend WithEvents ButtonLapTimeEdit As System.Windows.Forms.Button
     Friend WithEvents TabPageDataGridRef As System.Windows.Forms.TabPage
     Friend WithEvents Label29 As System.Windows.Forms.Label
     Friend WithEvents Label30 As System.Windows.Forms.Label
@@ -82,7 +82,7 @@ Partial Class FormMain
     Friend WithEvents TextBoxLoggerSerialRef As System.Windows.Forms.TextBox
     Friend WithEvents TextBoxFileDateTimeRef As System.Windows.Forms.TextBox
     Friend WithEvents TextBoxHeaderDateTimeRef As System.Windows.Forms.TextBox
-    Friend WithEvents TextBoxDataFomatIDRef As System.Windows.Forms.TextBox
+    Friend WithEvents TextBoxDataFormatIDRef As System.Windows.Forms.TextBox
     Friend WithEvents TextBoxFirmwareIDRef As System.Windows.Forms.TextBox
     Friend WithEvents DataGridViewRef As System.Windows.Forms.DataGridView
 End Class

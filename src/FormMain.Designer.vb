@@ -52,7 +52,7 @@ Partial Class FormMain
     Friend WithEvents Label23 As System.Windows.Forms.Label
     Friend WithEvents TextBoxTHPer As System.Windows.Forms.TextBox
     Friend WithEvents TabPageSummary As System.Windows.Forms.TabPage
-    Friend WithEvents ButtonSummartDataLoad As System.Windows.Forms.Button
+    Friend WithEvents ButtonSummaryDataLoad As System.Windows.Forms.Button
     Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
     Friend WithEvents ChartSum1 As System.Windows.Forms.DataVisualization.Charting.Chart

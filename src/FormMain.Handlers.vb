@@ -38,7 +38,7 @@ Partial Public Class FormMain
     Private Sub DataInfoClearMain()
 
         TextBoxLoggerSerialMain.Text = ""
-        TextBoxDataFomatIDMain.Text = ""
+        TextBoxDataFormatIDMain.Text = ""
         TextBoxFirmwareIDMain.Text = ""
         TextBoxHeaderDateTimeMain.Text = ""
         TextBoxFileDateTimeMain.Text = ""
@@ -69,7 +69,7 @@ Partial Public Class FormMain
     Private Sub DataInfoClearRef()
 
         TextBoxLoggerSerialRef.Text = ""
-        TextBoxDataFomatIDRef.Text = ""
+        TextBoxDataFormatIDRef.Text = ""
         TextBoxFirmwareIDRef.Text = ""
         TextBoxHeaderDateTimeRef.Text = ""
         TextBoxFileDateTimeRef.Text = ""

@@ -124,11 +124,11 @@ Partial Public Class FormMain
         Me.Label4 = New System.Windows.Forms.Label()
         Me.TextBoxHeaderDateTimeMain = New System.Windows.Forms.TextBox()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.TextBoxDataFomatIDMain = New System.Windows.Forms.TextBox()
+        Me.TextBoxDataFormatIDMain = New System.Windows.Forms.TextBox()
         Me.Label13 = New System.Windows.Forms.Label()
         Me.TextBoxFirmwareIDMain = New System.Windows.Forms.TextBox()
         Me.Label14 = New System.Windows.Forms.Label()
-        Me.ButtonLapTimeEsit = New System.Windows.Forms.Button()
+        Me.ButtonLapTimeEdit = New System.Windows.Forms.Button()
         Me.TabPageDataGridRef = New System.Windows.Forms.TabPage()
         Me.TextBoxRefAveLap = New System.Windows.Forms.TextBox()
         Me.Label51 = New System.Windows.Forms.Label()
@@ -158,7 +158,7 @@ Partial Public Class FormMain
         Me.TextBoxLoggerSerialRef = New System.Windows.Forms.TextBox()
         Me.TextBoxFileDateTimeRef = New System.Windows.Forms.TextBox()
         Me.TextBoxHeaderDateTimeRef = New System.Windows.Forms.TextBox()
-        Me.TextBoxDataFomatIDRef = New System.Windows.Forms.TextBox()
+        Me.TextBoxDataFormatIDRef = New System.Windows.Forms.TextBox()
         Me.TextBoxFirmwareIDRef = New System.Windows.Forms.TextBox()
         Me.TabPageConfig = New System.Windows.Forms.TabPage()
         Me.Label26 = New System.Windows.Forms.Label()
@@ -202,7 +202,7 @@ Partial Public Class FormMain
         Me.ChartSum7 = New System.Windows.Forms.DataVisualization.Charting.Chart()
         Me.TabPage9 = New System.Windows.Forms.TabPage()
         Me.ChartSum8 = New System.Windows.Forms.DataVisualization.Charting.Chart()
-        Me.ButtonSummartDataLoad = New System.Windows.Forms.Button()
+        Me.ButtonSummaryDataLoad = New System.Windows.Forms.Button()
         Me.TabPageMov = New System.Windows.Forms.TabPage()
         Me.ButtonMovPlay = New System.Windows.Forms.Button()
         Me.ButtonMovFileOpen = New System.Windows.Forms.Button()
@@ -1082,11 +1082,11 @@ Partial Public Class FormMain
         Me.TabPageDataGridMain.Controls.Add(Me.Label4)
         Me.TabPageDataGridMain.Controls.Add(Me.TextBoxHeaderDateTimeMain)
         Me.TabPageDataGridMain.Controls.Add(Me.Label3)
-        Me.TabPageDataGridMain.Controls.Add(Me.TextBoxDataFomatIDMain)
+        Me.TabPageDataGridMain.Controls.Add(Me.TextBoxDataFormatIDMain)
         Me.TabPageDataGridMain.Controls.Add(Me.Label13)
         Me.TabPageDataGridMain.Controls.Add(Me.TextBoxFirmwareIDMain)
         Me.TabPageDataGridMain.Controls.Add(Me.Label14)
-        Me.TabPageDataGridMain.Controls.Add(Me.ButtonLapTimeEsit)
+        Me.TabPageDataGridMain.Controls.Add(Me.ButtonLapTimeEdit)
         Me.TabPageDataGridMain.Location = New System.Drawing.Point(4, 22)
         Me.TabPageDataGridMain.Name = "TabPageDataGridMain"
         Me.TabPageDataGridMain.Padding = New System.Windows.Forms.Padding(3)
@@ -1363,16 +1363,16 @@ Partial Public Class FormMain
         Me.Label3.TabIndex = 74
         Me.Label3.Text = "Header Date Time"
         '
-        'TextBoxDataFomatIDMain
+        'TextBoxDataFormatIDMain
         '
-        Me.TextBoxDataFomatIDMain.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.TextBoxDataFomatIDMain.Location = New System.Drawing.Point(88, 411)
-        Me.TextBoxDataFomatIDMain.Name = "TextBoxDataFomatIDMain"
-        Me.TextBoxDataFomatIDMain.ReadOnly = True
-        Me.TextBoxDataFomatIDMain.Size = New System.Drawing.Size(75, 19)
-        Me.TextBoxDataFomatIDMain.TabIndex = 69
-        Me.TextBoxDataFomatIDMain.TabStop = False
-        Me.TextBoxDataFomatIDMain.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TextBoxDataFormatIDMain.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxDataFormatIDMain.Location = New System.Drawing.Point(88, 411)
+        Me.TextBoxDataFormatIDMain.Name = "TextBoxDataFormatIDMain"
+        Me.TextBoxDataFormatIDMain.ReadOnly = True
+        Me.TextBoxDataFormatIDMain.Size = New System.Drawing.Size(75, 19)
+        Me.TextBoxDataFormatIDMain.TabIndex = 69
+        Me.TextBoxDataFormatIDMain.TabStop = False
+        Me.TextBoxDataFormatIDMain.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'Label13
         '
@@ -1405,15 +1405,15 @@ Partial Public Class FormMain
         Me.Label14.TabIndex = 72
         Me.Label14.Text = "Firmware ID"
         '
-        'ButtonLapTimeEsit
+        'ButtonLapTimeEdit
         '
-        Me.ButtonLapTimeEsit.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ButtonLapTimeEsit.Location = New System.Drawing.Point(728, 13)
-        Me.ButtonLapTimeEsit.Name = "ButtonLapTimeEsit"
-        Me.ButtonLapTimeEsit.Size = New System.Drawing.Size(111, 23)
-        Me.ButtonLapTimeEsit.TabIndex = 48
-        Me.ButtonLapTimeEsit.Text = "Lap Time Edit"
-        Me.ButtonLapTimeEsit.UseVisualStyleBackColor = True
+        Me.ButtonLapTimeEdit.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ButtonLapTimeEdit.Location = New System.Drawing.Point(728, 13)
+        Me.ButtonLapTimeEdit.Name = "ButtonLapTimeEdit"
+        Me.ButtonLapTimeEdit.Size = New System.Drawing.Size(111, 23)
+        Me.ButtonLapTimeEdit.TabIndex = 48
+        Me.ButtonLapTimeEdit.Text = "Lap Time Edit"
+        Me.ButtonLapTimeEdit.UseVisualStyleBackColor = True
         '
         'TabPageDataGridRef
         '
@@ -1445,7 +1445,7 @@ Partial Public Class FormMain
         Me.TabPageDataGridRef.Controls.Add(Me.TextBoxLoggerSerialRef)
         Me.TabPageDataGridRef.Controls.Add(Me.TextBoxFileDateTimeRef)
         Me.TabPageDataGridRef.Controls.Add(Me.TextBoxHeaderDateTimeRef)
-        Me.TabPageDataGridRef.Controls.Add(Me.TextBoxDataFomatIDRef)
+        Me.TabPageDataGridRef.Controls.Add(Me.TextBoxDataFormatIDRef)
         Me.TabPageDataGridRef.Controls.Add(Me.TextBoxFirmwareIDRef)
         Me.TabPageDataGridRef.Location = New System.Drawing.Point(4, 22)
         Me.TabPageDataGridRef.Name = "TabPageDataGridRef"
@@ -1743,16 +1743,16 @@ Partial Public Class FormMain
         Me.TextBoxHeaderDateTimeRef.TabStop = False
         Me.TextBoxHeaderDateTimeRef.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'TextBoxDataFomatIDRef
+        'TextBoxDataFormatIDRef
         '
-        Me.TextBoxDataFomatIDRef.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.TextBoxDataFomatIDRef.Location = New System.Drawing.Point(88, 411)
-        Me.TextBoxDataFomatIDRef.Name = "TextBoxDataFomatIDRef"
-        Me.TextBoxDataFomatIDRef.ReadOnly = True
-        Me.TextBoxDataFomatIDRef.Size = New System.Drawing.Size(75, 19)
-        Me.TextBoxDataFomatIDRef.TabIndex = 70
-        Me.TextBoxDataFomatIDRef.TabStop = False
-        Me.TextBoxDataFomatIDRef.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.TextBoxDataFormatIDRef.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TextBoxDataFormatIDRef.Location = New System.Drawing.Point(88, 411)
+        Me.TextBoxDataFormatIDRef.Name = "TextBoxDataFormatIDRef"
+        Me.TextBoxDataFormatIDRef.ReadOnly = True
+        Me.TextBoxDataFormatIDRef.Size = New System.Drawing.Size(75, 19)
+        Me.TextBoxDataFormatIDRef.TabIndex = 70
+        Me.TextBoxDataFormatIDRef.TabStop = False
+        Me.TextBoxDataFormatIDRef.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'TextBoxFirmwareIDRef
         '
@@ -2035,7 +2035,7 @@ Partial Public Class FormMain
         'TabPageSummary
         '
         Me.TabPageSummary.Controls.Add(Me.TabControl2)
-        Me.TabPageSummary.Controls.Add(Me.ButtonSummartDataLoad)
+        Me.TabPageSummary.Controls.Add(Me.ButtonSummaryDataLoad)
         Me.TabPageSummary.Location = New System.Drawing.Point(4, 22)
         Me.TabPageSummary.Name = "TabPageSummary"
         Me.TabPageSummary.Padding = New System.Windows.Forms.Padding(3)
@@ -2303,14 +2303,14 @@ Partial Public Class FormMain
         Me.ChartSum8.TabIndex = 6
         Me.ChartSum8.Text = "Chart3"
         '
-        'ButtonSummartDataLoad
+        'ButtonSummaryDataLoad
         '
-        Me.ButtonSummartDataLoad.Location = New System.Drawing.Point(6, 6)
-        Me.ButtonSummartDataLoad.Name = "ButtonSummartDataLoad"
-        Me.ButtonSummartDataLoad.Size = New System.Drawing.Size(75, 23)
-        Me.ButtonSummartDataLoad.TabIndex = 0
-        Me.ButtonSummartDataLoad.Text = "Load"
-        Me.ButtonSummartDataLoad.UseVisualStyleBackColor = True
+        Me.ButtonSummaryDataLoad.Location = New System.Drawing.Point(6, 6)
+        Me.ButtonSummaryDataLoad.Name = "ButtonSummaryDataLoad"
+        Me.ButtonSummaryDataLoad.Size = New System.Drawing.Size(75, 23)
+        Me.ButtonSummaryDataLoad.TabIndex = 0
+        Me.ButtonSummaryDataLoad.Text = "Load"
+        Me.ButtonSummaryDataLoad.UseVisualStyleBackColor = True
         '
         'TabPageMov
         '

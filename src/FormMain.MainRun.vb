@@ -53,7 +53,7 @@ Partial Public Class FormMain
             TextBoxFileNameMain.Text = .FileNameWithDirName
             TextBoxLapsAndTimeMain.Text = .Laps.ToString + "L " + .TimeStr
 
-            TextBoxDataFomatIDMain.Text = .DataHeader.DataFormatVer.ToString
+            TextBoxDataFormatIDMain.Text = .DataHeader.DataFormatVer.ToString
             TextBoxFirmwareIDMain.Text = .DataHeader.LoggerFirmVer.ToString.ToString
             TextBoxHeaderDateTimeMain.Text = .DataHeader.DataDate.ToString
             TextBoxFileDateTimeMain.Text = .DataHeader.FileDate.ToString

@@ -40,7 +40,7 @@ Public Class JobTests
         Assert.EndsWith("run.dat", form.TextBoxFileNameMain.Text)
         Assert.Equal("3L 0min 37.00", form.TextBoxLapsAndTimeMain.Text)
         Assert.Equal("4321", form.TextBoxLoggerSerialMain.Text)
-        Assert.Equal("2", form.TextBoxDataFomatIDMain.Text)
+        Assert.Equal("2", form.TextBoxDataFormatIDMain.Text)
         Assert.Equal("7", form.TextBoxFirmwareIDMain.Text)
         Assert.Equal(New DateTime(2026, 5, 1, 10, 20, 30).ToString, form.TextBoxHeaderDateTimeMain.Text)
         Assert.Equal(File.GetLastWriteTime(fileName).ToString, form.TextBoxFileDateTimeMain.Text)
@@ -293,7 +293,7 @@ Public Class JobTests
         OpenMain(fileName)
         form.TabControl1.SelectedTab = form.TabPageInfo
 
-        AnswerDialogs(AddressOf form.ButtonLapTimeEsit.PerformClick,
+        AnswerDialogs(AddressOf form.ButtonLapTimeEdit.PerformClick,
             Sub(dialog)
                 Dim edit = DirectCast(dialog, FormLapTimeEdit)
                 edit.TextBoxLapTimeList.Text = "2.00" & vbLf & "10.00"
@@ -304,7 +304,7 @@ Public Class JobTests
         Assert.Equal(4US, form.mainData.DataDetailList(3800).Lap)
         Assert.False(File.Exists(fileName & ".bak"))
 
-        AnswerDialogs(AddressOf form.ButtonLapTimeEsit.PerformClick,
+        AnswerDialogs(AddressOf form.ButtonLapTimeEdit.PerformClick,
             Sub(dialog)
                 Dim edit = DirectCast(dialog, FormLapTimeEdit)
                 Assert.Equal("1.00" & vbCrLf & "12.00" & vbCrLf & "11.50" & vbCrLf & "13.50" & vbCrLf, edit.TextBoxLapTimeList.Text)
@@ -337,7 +337,7 @@ Public Class JobTests
             Function(k) WriteDat(2, Enumerable.Range(0, k + 2).SelectMany(Function(lap) Run(lap, 0, 100 + 10 * lap)), "s" & k & ".dat")).ToList()
         form.TabControl1.SelectedTab = form.TabPageSummary
 
-        AnswerDialogs(AddressOf form.ButtonSummartDataLoad.PerformClick,
+        AnswerDialogs(AddressOf form.ButtonSummaryDataLoad.PerformClick,
             New Action(Of Form)() {Sub(dialog)
                  Dim summary = DirectCast(dialog, DialogSummary)
                  For Each button In {summary.ButtonOpen1, summary.ButtonOpen2, summary.ButtonOpen3, summary.ButtonOpen4, summary.ButtonOpen5}
@@ -361,7 +361,7 @@ Public Class JobTests
         Assert.Equal(3, form.ChartSum4.Series("THP3").Points.Count)
         Assert.Equal(3, form.ChartSum6.Series("BattV3").Points.Count)
 
-        AnswerDialogs(AddressOf form.ButtonSummartDataLoad.PerformClick,
+        AnswerDialogs(AddressOf form.ButtonSummaryDataLoad.PerformClick,
             Sub(dialog)
                 Dim summary = DirectCast(dialog, DialogSummary)
                 summary.ButtonClear.PerformClick()
