@@ -297,8 +297,8 @@ Partial Public Class FormMain
             Dim LeftEdge As Integer = 0
             Dim LeftSpace As Integer = 4
 
-            Dim gHight As Integer = 99
-            Dim gWidth As Integer = 100
+            Dim gWidth As Integer = 99
+            Dim gHeight As Integer = 100
 
             With .ChartAreas("ChartAreaRPM").InnerPlotPosition
                 .Auto = False
@@ -310,8 +310,8 @@ Partial Public Class FormMain
             End With
             With .ChartAreas("ChartAreaRPM").Position
                 .Auto = False
-                .Width = gHight 'パーセント
-                .Height = gWidth
+                .Width = gWidth 'パーセント
+                .Height = gHeight
                 .X = LeftEdge
                 .Y = 3
             End With
@@ -324,8 +324,8 @@ Partial Public Class FormMain
             End With
             With .ChartAreas("ChartAreaAccLong").Position
                 .Auto = False
-                .Width = gHight 'パーセント
-                .Height = gWidth
+                .Width = gWidth 'パーセント
+                .Height = gHeight
                 .X = LeftEdge
                 .Y = 3
             End With
@@ -338,8 +338,8 @@ Partial Public Class FormMain
             End With
             With .ChartAreas("ChartAreaAccLat").Position
                 .Auto = False
-                .Width = gHight 'パーセント
-                .Height = gWidth
+                .Width = gWidth 'パーセント
+                .Height = gHeight
                 .X = LeftEdge
                 .Y = 3
             End With
@@ -352,8 +352,8 @@ Partial Public Class FormMain
             End With
             With .ChartAreas("ChartAreaRadioTH").Position
                 .Auto = False
-                .Width = gHight 'パーセント
-                .Height = gWidth
+                .Width = gWidth 'パーセント
+                .Height = gHeight
                 .X = LeftEdge
                 .Y = 3
             End With
@@ -366,8 +366,8 @@ Partial Public Class FormMain
             End With
             With .ChartAreas("ChartAreaRadioST").Position
                 .Auto = False
-                .Width = gHight 'パーセント
-                .Height = gWidth
+                .Width = gWidth 'パーセント
+                .Height = gHeight
                 .X = LeftEdge
                 .Y = 3
             End With
@@ -388,8 +388,8 @@ Partial Public Class FormMain
             Dim LeftEdge As Integer = 0
             Dim LeftSpace As Integer = 4
 
-            Dim gHight As Integer = 99
-            Dim gWidth As Integer = 100
+            Dim gWidth As Integer = 99
+            Dim gHeight As Integer = 100
 
             With .ChartAreas("ChartAreaTemp1").InnerPlotPosition
                 .Auto = False
@@ -400,8 +400,8 @@ Partial Public Class FormMain
             End With
             With .ChartAreas("ChartAreaTemp1").Position
                 .Auto = False
-                .Width = gHight 'パーセント
-                .Height = gWidth
+                .Width = gWidth 'パーセント
+                .Height = gHeight
                 .X = LeftEdge
                 .Y = 3
             End With
@@ -415,8 +415,8 @@ Partial Public Class FormMain
             End With
             With .ChartAreas("ChartAreaTemp2").Position
                 .Auto = False
-                .Width = gHight 'パーセント
-                .Height = gWidth
+                .Width = gWidth 'パーセント
+                .Height = gHeight
                 .X = LeftEdge
                 .Y = 3
             End With
@@ -429,8 +429,8 @@ Partial Public Class FormMain
             End With
             With .ChartAreas("ChartAreaVOLT").Position
                 .Auto = False
-                .Width = gHight 'パーセント
-                .Height = gWidth
+                .Width = gWidth 'パーセント
+                .Height = gHeight
                 .X = LeftEdge
                 .Y = 3
             End With
@@ -443,8 +443,8 @@ Partial Public Class FormMain
             End With
             With .ChartAreas("Current").Position
                 .Auto = False
-                .Width = gHight 'パーセント
-                .Height = gWidth
+                .Width = gWidth 'パーセント
+                .Height = gHeight
                 .X = LeftEdge
                 .Y = 3
             End With

@@ -13,7 +13,7 @@ Partial Public Class FormMain
         changeConfig = True
     End Sub
 
-    Private Sub TextBoxRpmMax_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxRpmRange.TextChanged
+    Private Sub TextBoxRpmRange_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxRpmRange.TextChanged
         changeConfig = True
     End Sub
 
@@ -33,7 +33,7 @@ Partial Public Class FormMain
     ''' Config is saved only on a switch to tab 0, 1 or 4. Tabs 2 and 3 leave the flag set, so the
     ''' save happens on a later switch.
     ''' </summary>
-    Private Sub TabControl1_TabIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
+    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
         Select Case DirectCast(sender, TabControl).SelectedIndex
             Case 0, 1
                 If changeConfig Then

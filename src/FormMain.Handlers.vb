@@ -175,13 +175,13 @@ Partial Public Class FormMain
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FormMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.WindowState = FormWindowState.Maximized
 
     End Sub
 
-    Private Sub Form1_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub FormMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Display settings are written only on close.
         SaveConfig()
@@ -252,7 +252,7 @@ Partial Public Class FormMain
     Private Sub UpdateFileInfo(ByVal pFileName As String, ByVal pFileSize As UInt64, ByVal pStartPoint As Double)
 
         Dim rowArray() As DataRow
-        Dim recCropInfo As DataRow
+        Dim recFileInfo As DataRow
 
         ' An empty name, as before any movie is opened, stores nothing.
         If pFileName <> "" Then
@@ -267,12 +267,12 @@ Partial Public Class FormMain
                     rowArray(0)("START_POINT") = pStartPoint
                 Else
                     ' insert
-                    recCropInfo = dtSetFileInfo.Tables("FILE_INFO").NewRow
-                    recCropInfo("FILE_NAME") = pFileName
-                    recCropInfo("FILE_SIZE") = pFileSize
-                    recCropInfo("START_POINT") = pStartPoint
+                    recFileInfo = dtSetFileInfo.Tables("FILE_INFO").NewRow
+                    recFileInfo("FILE_NAME") = pFileName
+                    recFileInfo("FILE_SIZE") = pFileSize
+                    recFileInfo("START_POINT") = pStartPoint
 
-                    dtSetFileInfo.Tables("FILE_INFO").Rows.Add(recCropInfo)
+                    dtSetFileInfo.Tables("FILE_INFO").Rows.Add(recFileInfo)
 
                 End If
 

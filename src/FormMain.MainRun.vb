@@ -502,11 +502,11 @@ Partial Public Class FormMain
         Dim rpmSum As Integer = 0
         Dim THSum As Integer = 0
 
-        Dim sectNo As Integer = 0
+        Dim selectedLap As Integer = 0
 
-        sectNo = Me.ComboBoxMainLap.SelectedIndex
+        selectedLap = Me.ComboBoxMainLap.SelectedIndex
         ' No combo entry selected means nothing is plotted and the boxes keep their old values.
-        If sectNo < 0 Then
+        If selectedLap < 0 Then
             Exit Sub
         End If
 
@@ -517,23 +517,23 @@ Partial Public Class FormMain
         Else
 
             If selectedSector = -1 Then
-                If sectNo < mainData.LapSumDataList.Count Then
-                    st = mainData.LapSumDataList(sectNo).StartRecNo
-                    ed = mainData.LapSumDataList(sectNo).EndRecNo
+                If selectedLap < mainData.LapSumDataList.Count Then
+                    st = mainData.LapSumDataList(selectedLap).StartRecNo
+                    ed = mainData.LapSumDataList(selectedLap).EndRecNo
                 Else
                     ' The trailing entry starts one record after the last lap ends and runs to the
                     ' end of the recording.
-                    st = mainData.LapSumDataList(sectNo - 1).EndRecNo + 1
+                    st = mainData.LapSumDataList(selectedLap - 1).EndRecNo + 1
                     ed = mainData.DataDetailList.Count - 1
                 End If
             Else
-                If sectNo < mainData.LapSumDataList.Count Then
+                If selectedLap < mainData.LapSumDataList.Count Then
                     ' A lap with fewer sectors than the selected one is skipped entirely.
-                    If selectedSector >= mainData.LapSumDataList(sectNo).sectorTimeList.Count Then
+                    If selectedSector >= mainData.LapSumDataList(selectedLap).sectorTimeList.Count Then
                         Exit Sub
                     End If
-                    st = mainData.LapSumDataList(sectNo).sectorTimeList(selectedSector).StartRecNo
-                    ed = mainData.LapSumDataList(sectNo).sectorTimeList(selectedSector).EndRecNo
+                    st = mainData.LapSumDataList(selectedLap).sectorTimeList(selectedSector).StartRecNo
+                    ed = mainData.LapSumDataList(selectedLap).sectorTimeList(selectedSector).EndRecNo
                 Else
                     ' The trailing entry has no sectors, so it is skipped too.
                     Exit Sub
@@ -711,7 +711,7 @@ Partial Public Class FormMain
         MsgBox("OK")
     End Sub
 
-    Private Sub Form1_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub FormMain_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' The file version of the executing assembly is appended to the window title.
         Dim verInfo As System.Diagnostics.FileVersionInfo = System.Diagnostics.FileVersionInfo.GetVersionInfo(System.Reflection.Assembly.GetExecutingAssembly.Location)
         Me.Text += " " + verInfo.FileVersion
