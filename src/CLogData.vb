@@ -79,9 +79,7 @@ Public Class CLogData
     ''' </summary>
     Public ReadOnly Property TimeStr As String
         Get
-            Dim s As String
-            s = CInt(Math.Floor(Time / 60)).ToString & "min " & (Time Mod 60).ToString("00.00")
-            Return s
+            Return CInt(Math.Floor(Time / 60)).ToString & "min " & (Time Mod 60).ToString("00.00")
         End Get
     End Property
     Public ReadOnly Property DataHeader As CLogDataHeader

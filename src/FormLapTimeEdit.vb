@@ -104,9 +104,7 @@ Public Class FormLapTimeEdit
             '=================
             'RPM   
             For i = 0 To data.DataDetailList.Count - 1
-                Dim detail As CLogDataDetail
-                detail = data.DataDetailList(i)
-                If detail.Lap = index Then
+                If data.DataDetailList(i).Lap = index Then
                     graphIndex += 1
                     ' X restarts at 0.01 s for each lap so the laps overlay.
                     Chart1.Series("RPM" + index.ToString).Points.AddXY(graphIndex / 100.0, data.RPM(i, 5))

@@ -292,7 +292,7 @@ Partial Public Class FormMain
             ' InnerPlotPosition values are percentages of the chart area, not pixels. Here each
             ' band is 19% apart and 16% tall, so the five plots start at 0, 19, 38, 57 and 76% and
             ' each is followed by a 3% gap. The last plot ends at 92%.
-            LengthY = Math.Truncate(20) - 1 'pixel
+            LengthY = 20 - 1 'pixel
             LengthX = LengthY - 3
             Dim LeftEdge As Integer = 0
             Dim LeftSpace As Integer = 4
@@ -383,7 +383,7 @@ Partial Public Class FormMain
             Dim LengthX As Double '作図単位長 Fontsizeは１に近いほどよい pixel
             ' Chart2 has four bands instead of five, so the unit is 24% and each plot is 21% tall.
             ' Plots start at 0, 24, 48 and 72% and the last one ends at 93%.
-            LengthY = Math.Truncate(25) - 1 'pixel
+            LengthY = 25 - 1 'pixel
             LengthX = LengthY - 3
             Dim LeftEdge As Integer = 0
             Dim LeftSpace As Integer = 4

@@ -40,7 +40,7 @@ Partial Public Class FormMain
             ' This shows the lap count, then "L ", then the run time text.
             TextBoxLapsAndTimeRef.Text = .Laps.ToString & "L " & .TimeStr
             TextBoxDataFormatIDRef.Text = .DataHeader.DataFormatVer.ToString
-            TextBoxFirmwareIDRef.Text = .DataHeader.LoggerFirmVer.ToString.ToString
+            TextBoxFirmwareIDRef.Text = .DataHeader.LoggerFirmVer.ToString
             TextBoxHeaderDateTimeRef.Text = .DataHeader.DataDate.ToString
             TextBoxFileDateTimeRef.Text = .DataHeader.FileDate.ToString
             TextBoxLoggerSerialRef.Text = .DataHeader.LoggerID.ToString

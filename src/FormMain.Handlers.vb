@@ -465,7 +465,7 @@ Partial Public Class FormMain
                 .Left = LabelLine.Left + 3
                 ' The index divided by 100 is the time in seconds at 0.01 s per sample, so index
                 ' 2500 shows 25.
-                .Text = CStr(dispDataId / CDbl((100).ToString("0.00")))
+                .Text = CStr(dispDataId / 100)
                 ' The time box sits 50 px above the bottom of the line.
                 .Top = LabelLine.Size.Height - 50
             End With
@@ -473,7 +473,7 @@ Partial Public Class FormMain
             With TextBoxLineTime2
                 .Visible = True
                 .Left = LabelLine.Left + 3
-                .Text = CStr(dispDataId / CDbl((100).ToString("0.00")))
+                .Text = CStr(dispDataId / 100)
                 .Top = LabelLine.Size.Height - 50
             End With
 

@@ -54,7 +54,7 @@ Partial Public Class FormMain
             TextBoxLapsAndTimeMain.Text = .Laps.ToString + "L " + .TimeStr
 
             TextBoxDataFormatIDMain.Text = .DataHeader.DataFormatVer.ToString
-            TextBoxFirmwareIDMain.Text = .DataHeader.LoggerFirmVer.ToString.ToString
+            TextBoxFirmwareIDMain.Text = .DataHeader.LoggerFirmVer.ToString
             TextBoxHeaderDateTimeMain.Text = .DataHeader.DataDate.ToString
             TextBoxFileDateTimeMain.Text = .DataHeader.FileDate.ToString
             TextBoxLoggerSerialMain.Text = .DataHeader.LoggerID.ToString
@@ -643,8 +643,8 @@ Partial Public Class FormMain
         Next
 
         ' rpmMax and rpmMin still read -1 if the loop plotted nothing.
-        TextBoxRpmMax.Text = CDbl(rpmMax).ToString("0")
-        TextBoxRpmMin.Text = CDbl(rpmMin).ToString("0")
+        TextBoxRpmMax.Text = rpmMax.ToString("0")
+        TextBoxRpmMin.Text = rpmMin.ToString("0")
         TextBoxRpmAve.Text = (rpmSum / recCount).ToString("0")
         TextBoxTHPer.Text = (THSum / recCount).ToString("0.0")
 
